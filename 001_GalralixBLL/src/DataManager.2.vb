@@ -1,0 +1,2 @@
+Imports System.collections.generic
+Imports System.Data.SqlClient

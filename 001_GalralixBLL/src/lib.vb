@@ -1,0 +1,2 @@
+Imports System.Web
+Imports System.Net.Mail

@@ -1,0 +1,5 @@
+Partial Class dsReportStudentPortfolio
+Partial Public Class dsReportStudentPortfolioDataTable
+End Class
+
+End Class

@@ -1,0 +1,4 @@
+''' <summary>
+''' Changing this signature breaks every handler method bound to events declared with it.
+''' </summary>
+Public Delegate Sub ParameterEventHandler(ByVal sender As Object, ByVal e As ParamEventArgs)
