@@ -15,7 +15,7 @@ Public MustInherit Class TestDatabase
         DataAccess = New SqlDataAccess(GlobalData.ConnectionString)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         If File.Exists(DatabaseFile) Then File.Delete(DatabaseFile)
     End Sub
 

@@ -310,8 +310,9 @@ Public Class MdiMain
             Me.Show()
             tsStatusLoggedName.Text = (String.Format("{0} '' ผู้ใช้ระบบ ", GlobalData.sCurrentUserName))
         Else
-            ' A cancelled or failed login closes this window instead of showing it.
-            Me.Close()
+            ' A cancelled or failed login closes this window instead of showing it, once Load has
+            ' returned: a form closed inside its own Load cannot be shown on Mono.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
     End Sub
 
