@@ -22,7 +22,11 @@ Namespace Microsoft.ApplicationBlocks.Data
                     Using pAdapter As New SqliteDataAdapter(pCommand)
                         pAdapter.Fill(ds)
                     End Using
-                    Return ds
+                    Dim pResult As New DataSet
+                    For Each pTable As DataTable In ds.Tables
+                        pResult.Tables.Add(AsSqlClientTypes(pTable))
+                    Next
+                    Return pResult
                 End Using
             End Using
         End Function
@@ -49,6 +53,20 @@ Namespace Microsoft.ApplicationBlocks.Data
                     Return pCommand.ExecuteScalar()
                 End Using
             End Using
+        End Function
+
+        ' SQLite hands back its integers (keys, counts, sums) as Int64; SqlClient gives this
+        ' project's INT columns as Int32.
+        Private Shared Function AsSqlClientTypes(ByVal pTable As DataTable) As DataTable
+            Dim pResult As DataTable = pTable.Clone()
+            For Each pColumn As DataColumn In pResult.Columns
+                If pColumn.DataType Is GetType(Long) Then pColumn.DataType = GetType(Integer)
+            Next
+            For Each pRow As DataRow In pTable.Rows
+                pResult.Rows.Add(pRow.ItemArray)
+            Next
+            pResult.AcceptChanges()
+            Return pResult
         End Function
 
         ' Reads the connection string as SqlClient does. AttachDbFilename names the database file

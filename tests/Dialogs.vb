@@ -19,7 +19,13 @@ Public Class Dialogs
 
     Public Sub New()
         AddHandler m_pTimer.Tick, AddressOf Answer
+        AddHandler Application.ThreadException, AddressOf Failed
         m_pTimer.Start()
+    End Sub
+
+    ' An exception thrown by a click is kept among the messages, not shown.
+    Private Sub Failed(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        Messages.Add(e.Exception.ToString())
     End Sub
 
     Public Sub [Then](Of T As Form)(ByVal pStep As Action(Of T))
@@ -66,6 +72,7 @@ Public Class Dialogs
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, AddressOf Failed
         m_pTimer.Dispose()
     End Sub
 
