@@ -75,6 +75,7 @@ Public Class FrmGoodBevhaved
     End Sub
 
     Public Sub ClearControlsData()
+        m_nGoodBehavedCategoryId = 0
         txtCode.Text = ""
         txtName.Text = ""
         txtPoint.Text = ""

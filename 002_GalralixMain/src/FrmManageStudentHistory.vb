@@ -282,6 +282,7 @@ Public Class FrmManageStudentHistory
             objStudentEdit.Sex = "Female"
         End If
         objStudentEdit.Birthday = dtpBirthday.Value
+        objStudentEdit.Address = txtAddress.Text
         objStudentEdit.ProvinceId = cbxProvince.SelectedValue
         objStudentEdit.AmphurId = cbxAmphur.SelectedValue
         objStudentEdit.DistrictId = cbxDistrict.SelectedValue
@@ -594,10 +595,10 @@ Public Class FrmManageStudentHistory
             End If
         Else
             If txtSearchStudent.Text.Trim <> "" Then
-                ' The text is turned into an integer and matched against StudentId, not
-                ' StudentCode, as a substring. For example, 12 matches 12, 112 and 1203.
+                ' The text is turned into an integer and matched against StudentCode, the code the
+                ' list shows, as a substring. For example, 12 matches 12, 112 and 1203.
                 Dim nCode As Integer = DataManager.ConvertToInteger(txtSearchStudent.Text, 0)
-                strWhereCondition = String.Format(" WHERE StudentId LIKE N'%{0}%' ORDER BY StudentId", nCode)
+                strWhereCondition = String.Format(" WHERE StudentCode LIKE N'%{0}%' ORDER BY StudentId", nCode)
                 Dim dsStudent As DataSet = DataAccess.SearchStudentCode(strWhereCondition)
                 lstStudent.Items.Clear()
                 For i As Integer = 0 To dsStudent.Tables(0).Rows.Count - 1 Step 1

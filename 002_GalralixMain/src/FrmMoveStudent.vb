@@ -195,6 +195,25 @@ Public Class FrmMoveStudent
 
     End Sub
 
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
+        ClearListData()
+    End Sub
+
+    Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+        DeleteData()
+    End Sub
+
+    Private Sub lstStudent_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstStudent.SelectedIndexChanged
+        If lstStudent.SelectedItems.Count > 0 Then
+            m_nCurrentStudentId = lstStudent.SelectedItems(0).Tag
+            ShowDataOnControl(m_nCurrentStudentId)
+        End If
+    End Sub
+
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         SaveData()
         ' Runs after SaveData whether or not it succeeded, so a new search is needed to see the

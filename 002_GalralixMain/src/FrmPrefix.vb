@@ -41,6 +41,7 @@ Public Class FrmPrefix
         If Not IsNothing(pPrefix) Then
             txtPrefixCode.Text = String.Format("{0:000}", pPrefix.PrefixId)
             txtPrefixName.Text = pPrefix.PrefixName
+            chkOnlyStudent.Checked = pPrefix.OnlyStudent
         Else
             ' Clearing also resets the current id to 0, so a title missing from the database drops
             ' the form back to insert mode.

@@ -127,7 +127,7 @@ Public Class FrmSchool
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = DialogResult.OK Then
                 ' Only a positive count is treated as a delete. The row is then removed from the
                 ' list rather than reloading the whole list.
-                If DataAccess.DeleteByUserId(DataManager.ConvertToInteger(m_nCurrentSchoolId)) > 0 Then
+                If DataAccess.DeleteSchoolBySchoolId(DataManager.ConvertToInteger(m_nCurrentSchoolId)) > 0 Then
 
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     lstSchool.Items.Remove(lstSchool.SelectedItems(0))
