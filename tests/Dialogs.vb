@@ -72,7 +72,6 @@ Public Class Dialogs
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.WriteAllLines("/tmp/msgs.txt", Messages)
         RemoveHandler Application.ThreadException, AddressOf Failed
         m_pTimer.Dispose()
     End Sub
