@@ -34,3 +34,25 @@ Public MustInherit Class ProgramSession
     End Sub
 
 End Class
+
+''' <summary>Builds the school the behaviour and report screens work on.</summary>
+Public Module SchoolData
+
+    ''' <summary>A student as the student screen adds one, with its junior and senior scores.</summary>
+    Public Function AddStudent(ByVal pData As Galralix.Data.SqlDataAccess, ByVal sCode As String, ByVal nClassId As Integer, ByVal nTeacherId As Integer,
+                               Optional ByVal nYear As Integer = 2569, Optional ByVal nParentId As Integer = 0) As Integer
+        Dim nId As Integer = pData.AddStudent(New Student With {.StudentCode = sCode, .IdCard = "", .PrefixId = 1, .FirstName = "นักเรียน" & sCode,
+            .LastName = "สกุล" & sCode, .Sex = "Male", .Birthday = New Date(2012, 5, 1), .Address = "", .Zipcode = "", .Blood = "O", .MedicalProblem = "",
+            .DoilyPocketMoney = "", .LearningProblem = "", .Year = nYear, .ClassId = nClassId, .Term = 1, .TeacherId = nTeacherId, .ParentId = nParentId})
+        pData.AddScoreJunior(New ScoreJunior With {.Grade = 1, .StudentId = nId, .TotalBadPoint = 100, .TotalGoodPoint = 0})
+        pData.AddScoreSenior(New ScoreSenior With {.Grade = 2, .StudentId = nId, .TotalBadPoint = 100, .TotalGoodPoint = 0})
+        Return nId
+    End Function
+
+    ''' <summary>The table and the text objects a report viewer shows.</summary>
+    Public Function Shown(ByVal pViewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As Tuple(Of DataTable, String)
+        Return Tuple.Create(CType(pViewer.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable),
+                            pViewer.Controls.OfType(Of Label)().Single().Text)
+    End Function
+
+End Module
