@@ -38,7 +38,12 @@ Public Class FrmAppointmentForInviteParent
     End Sub
 
     Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
-
+        m_nCurrentStudentId = 0
+        LstData.Items.Clear()
+        lstBadName.Items.Clear()
+        txtParents.Text = ""
+        txtTeacher.Text = ""
+        txtPenalyName.Text = ""
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs)
@@ -154,7 +159,7 @@ Public Class FrmAppointmentForInviteParent
                     Dim studentId As Integer = DataManager.ConvertToInteger(dr("StudentId").ToString())
                     Dim studentPoint As Integer = 100 - DataManager.ConvertToInteger(dr("TotalBadPoint").ToString(), 0)
                     Dim thePenalty As Penalty = DataAccess.FindPenaltyByPoint(studentPoint)
-                    Dim isAppoint As Boolean = DataAccess.IsExistAppointment(CInt(cbxYear.Text), 1, thePenalty.PenaltyId, studentId)
+                    Dim isAppoint As Boolean = DataAccess.IsExistAppointment(CInt(cbxYear.Text), 2, thePenalty.PenaltyId, studentId)
 
                     Dim item As New ListViewItem(dr("StudentCode").ToString())
                     If isAppoint Then
