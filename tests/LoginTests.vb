@@ -17,17 +17,22 @@ Public Class LoginTests
             Assert.Equal("admin '' ผู้ใช้ระบบ ", pMain.tsStatusLoggedName.Text)
             Assert.Equal(1, GlobalData.nCurrentUserId)
 
-            ' Logging out brings the same dialog back empty; Cancel then closes the program.
-            Dim sUserName As String = Nothing
+            ' Logging out brings the same dialog back empty, and logging in again works.
+            Dim sLeftOver As String = Nothing
+            Dim nLoggedOut As Integer = -1
             pDialogs.Then(Of DlgLogin)(Sub(d)
-                                           sUserName = d.txtUserName.Text & d.txtPassWord.Text
-                                           d.btnCancel.PerformClick()
+                                           sLeftOver = d.txtUserName.Text & d.txtPassWord.Text
+                                           nLoggedOut = GlobalData.nCurrentUserId
+                                           d.txtUserName.Text = "admin"
+                                           d.txtPassWord.Text = "admin"
+                                           d.btnLogin.PerformClick()
                                        End Sub)
             pMain.tsLogout.PerformClick()
-            Application.DoEvents()
-            Assert.Equal("", sUserName)
-            Assert.Equal(0, GlobalData.nCurrentUserId)
-            Assert.True(pMain.IsDisposed)
+            Assert.Equal("", sLeftOver)
+            Assert.Equal(0, nLoggedOut)
+            Assert.True(pMain.Visible)
+            Assert.Equal("admin '' ผู้ใช้ระบบ ", pMain.tsStatusLoggedName.Text)
+            pMain.Dispose()
         End Using
     End Sub
 
