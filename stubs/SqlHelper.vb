@@ -16,8 +16,7 @@ Namespace Microsoft.ApplicationBlocks.Data
 
         Public Shared Function ExecuteDataset(ByVal connectionString As String, ByVal commandType As CommandType, ByVal commandText As String, ByVal ParamArray commandParameters As SqlParameter()) As DataSet
             Using pConnection As SqliteConnection = OpenConnection(connectionString)
-                Dim sSQL As String = PrepareCommand(commandText, commandParameters, Nothing)
-                Using pCommand As SqliteCommand = CreateCommand(pConnection, sSQL, commandText, commandParameters)
+                Using pCommand As SqliteCommand = CreateCommand(pConnection, commandText, commandParameters, Nothing)
                     Dim ds As New DataSet
                     Using pAdapter As New SqliteDataAdapter(pCommand)
                         pAdapter.Fill(ds)
@@ -33,8 +32,7 @@ Namespace Microsoft.ApplicationBlocks.Data
 
         Public Shared Function ExecuteNonQuery(ByVal connectionString As String, ByVal commandType As CommandType, ByVal commandText As String, ByVal ParamArray commandParameters As SqlParameter()) As Integer
             Using pConnection As SqliteConnection = OpenConnection(connectionString)
-                Dim sSQL As String = PrepareCommand(commandText, commandParameters, Nothing)
-                Using pCommand As SqliteCommand = CreateCommand(pConnection, sSQL, commandText, commandParameters)
+                Using pCommand As SqliteCommand = CreateCommand(pConnection, commandText, commandParameters, Nothing)
                     Return pCommand.ExecuteNonQuery()
                 End Using
             End Using
@@ -43,8 +41,7 @@ Namespace Microsoft.ApplicationBlocks.Data
         Public Shared Function ExecuteScalar(ByVal connectionString As String, ByVal commandType As CommandType, ByVal commandText As String, ByVal ParamArray commandParameters As SqlParameter()) As Object
             Using pConnection As SqliteConnection = OpenConnection(connectionString)
                 Dim bIdentity As Boolean
-                Dim sSQL As String = PrepareCommand(commandText, commandParameters, bIdentity)
-                Using pCommand As SqliteCommand = CreateCommand(pConnection, sSQL, commandText, commandParameters)
+                Using pCommand As SqliteCommand = CreateCommand(pConnection, commandText, commandParameters, bIdentity)
                     If Not bIdentity Then Return pCommand.ExecuteScalar()
                     ' "INSERT ... SELECT @@Identity": the insert, then the id it made.
                     pCommand.ExecuteNonQuery()
@@ -91,7 +88,14 @@ Namespace Microsoft.ApplicationBlocks.Data
             Return pConnection
         End Function
 
-        Private Shared Function CreateCommand(ByVal pConnection As SqliteConnection, ByVal sSQL As String, ByVal sOriginal As String, ByVal pParameters As SqlParameter()) As SqliteCommand
+        ' The command for the T-SQL, rewritten for SQLite, with its parameters bound. A trailing
+        ' "SELECT @@Identity" is left out of it; bIdentity tells the caller it was there.
+        Private Shared Function CreateCommand(ByVal pConnection As SqliteConnection, ByVal sOriginal As String, ByVal pParameters As SqlParameter(), ByRef bIdentity As Boolean) As SqliteCommand
+            Dim sSQL As String = sOriginal
+            Dim pIdentity As Match = Regex.Match(sSQL, "\bSELECT\s+@@Identity\s*;?\s*$", RegexOptions.IgnoreCase)
+            bIdentity = pIdentity.Success
+            If bIdentity Then sSQL = sSQL.Substring(0, pIdentity.Index)
+            sSQL = Rewrite(sSQL)
             Dim pCommand As New SqliteCommand(sSQL, pConnection)
             Dim pNames As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
             For Each pMatch As Match In Regex.Matches(OutsideLiterals(sSQL), "(?<![@\w])@\w+")
@@ -119,13 +123,6 @@ Namespace Microsoft.ApplicationBlocks.Data
                 If String.Equals(sGiven, sName, StringComparison.OrdinalIgnoreCase) Then Return pParameter
             Next
             Return Nothing
-        End Function
-
-        Private Shared Function PrepareCommand(ByVal sSQL As String, ByVal pParameters As SqlParameter(), ByRef bIdentity As Boolean) As String
-            Dim pIdentity As Match = Regex.Match(sSQL, "\bSELECT\s+@@Identity\s*;?\s*$", RegexOptions.IgnoreCase)
-            bIdentity = pIdentity.Success
-            If bIdentity Then sSQL = sSQL.Substring(0, pIdentity.Index)
-            Return Rewrite(sSQL)
         End Function
 
         ' The T-SQL forms SQLite lacks, rewritten outside string literals only.

@@ -5,14 +5,12 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers the modal windows a screen opens while a test clicks it: each queued step runs once
-''' on the first open form of its type, and every message box is read and answered (OK or Yes,
-''' or Cancel and No after Decline).
+''' on the first open form of its type, and every message box is read and answered OK or Yes.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
 
     Public ReadOnly Messages As New List(Of String)
-    Public Property Decline As Boolean
     Private ReadOnly m_pSteps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly m_pBusy As New HashSet(Of Form)
     Private ReadOnly m_pTimer As New Timer With {.Interval = 30}
@@ -45,9 +43,9 @@ Public Class Dialogs
                 Messages.Add(CStr(Field(pForm, "msgbox_text")))
                 Dim pButtons As MessageBoxButtons = CType(Field(pForm, "msgbox_buttons"), MessageBoxButtons)
                 If pButtons = MessageBoxButtons.YesNo OrElse pButtons = MessageBoxButtons.YesNoCancel Then
-                    pForm.DialogResult = If(Decline, DialogResult.No, DialogResult.Yes)
+                    pForm.DialogResult = DialogResult.Yes
                 Else
-                    pForm.DialogResult = If(Decline AndAlso pButtons <> MessageBoxButtons.OK, DialogResult.Cancel, DialogResult.OK)
+                    pForm.DialogResult = DialogResult.OK
                 End If
                 Return
             End If
