@@ -161,6 +161,27 @@ Public Class ManageDataTests
     End Sub
 
     <Fact>
+    Public Sub UserAndTeacherOpenWithTheirOwnPrefixAfterALowerPrefixIsDeleted()
+        DataAccess.DeletePrefixByPrefixId(2)
+        Dim nUser As Integer = DataAccess.AddUser(New User With {.PrefixId = 4, .FirstName = "มาลี", .LastName = "ศรีสุข", .IdCard = "3100000000002", .UserName = "malee", .Password = "secret"})
+        Dim pUsers As FrmUserSetting = Open(Of FrmUserSetting)(Main.ToolStripMenuItemUserSetting)
+        Pick(pUsers.LstUser, pUsers.LstUser.Items.Cast(Of ListViewItem).ToList().FindIndex(Function(i) CInt(i.Tag) = nUser))
+        Assert.Equal("นาง", pUsers.cbxPrefix.Text)
+        pUsers.txtFirstName.Text = "มาลีวรรณ"
+        pUsers.btnSave.PerformClick()
+        Assert.Equal(4, DataAccess.GetUserByUserId(nUser).PrefixId)
+
+        ' นางสาว (id 5) now stands at position 4, the last one.
+        DataAccess.AddTeacher(New Teacher With {.FirstName = "สมศรี", .LastName = "ใจดี", .Address = "", .ContactNumber = "", .PrefixId = 5, .ProvinceId = 2, .AmphurId = 3, .DistrictId = 6})
+        Dim pTeachers As FrmManageTeacher = Open(Of FrmManageTeacher)(Main.ToolStripMenuItemAj)
+        Pick(pTeachers.lstTeacher, 0)
+        Assert.Equal("นางสาว", pTeachers.cbxPrefix.Text)
+        pTeachers.txtLastName.Text = "ใจงาม"
+        pTeachers.btnSave.PerformClick()
+        Assert.Equal(5, DataAccess.GetTeacherByTeacherId(1).PrefixId)
+    End Sub
+
+    <Fact>
     Public Sub PrefixIsAddedAndEditingItsNameKeepsItsStudentsOnlyFlag()
         Dim pScreen As FrmPrefix = Open(Of FrmPrefix)(Main.ToolStripMenuItemPrefixSetting)
         pScreen.txtPrefixName.Text = "สามเณร"
@@ -178,6 +199,11 @@ Public Class ManageDataTests
         Assert.False(pPrefix.OnlyStudent)
         Pick(pScreen.lstPrefix, 5)
         Assert.True(pScreen.chkOnlyStudent.Checked)
+        ' Clear drops the tick of the opened prefix: a new one is for adults unless ticked.
+        pScreen.btnClean.PerformClick()
+        pScreen.txtPrefixName.Text = "ดร."
+        pScreen.btnSavePrefix.PerformClick()
+        Assert.False(DataAccess.GetPrefixByPrefixId(7).OnlyStudent)
 
         Pick(pScreen.lstPrefix, 5)
         pScreen.btnDeletePrefix.PerformClick()

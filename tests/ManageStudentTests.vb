@@ -32,6 +32,8 @@ Public Class ManageStudentTests
         Assert.Equal("บันทึกข้อมูลเรียบร้อย", Dialogs.LastMessage)
         Dim pStudent As Student = DataAccess.GetStudentByStudentCode(6001)
         Assert.Equal("1 หมู่ 1", pStudent.Address)
+        ' The save clears the form, the blood group too.
+        Assert.Null(pScreen.cbxBlood.SelectedItem)
         Dim pJunior As ScoreJunior = DataAccess.GetScoreJuniorByIdAndGrade(pStudent.StudentId, 1)
         Dim pSenior As ScoreSenior = DataAccess.GetScoreSeniorByIdAndGrade(pStudent.StudentId, 2)
         Assert.Equal({100, 0, 100, 0}, {pJunior.TotalBadPoint, pJunior.TotalGoodPoint, pSenior.TotalBadPoint, pSenior.TotalGoodPoint})

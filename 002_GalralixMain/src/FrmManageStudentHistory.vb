@@ -325,7 +325,7 @@ Public Class FrmManageStudentHistory
         Me.dtpBirthday.Value = Date.Now
         Me.txtZipcode.Text = ""
         Me.txtPhoneNumber.Text = ""
-        Me.cbxBlood.SelectedValue = ""
+        Me.cbxBlood.SelectedIndex = -1
         Me.txtMedicalProblem.Text = ""
         Me.txtDoilyPocketMoney.Text = ""
         Me.txtLearningProblem.Text = ""

@@ -102,9 +102,8 @@ Public Class FrmManageTeacher
             txtLastName.Text = pTeacher.LastName
             txtAddress.Text = pTeacher.Address
             txtContactNumber.Text = pTeacher.ContactNumber
-            ' The prefix id is used as a list position. Position 0 is the placeholder, so this
-            ' picks the right entry only while prefix ids are 1, 2, 3… in list order.
-            cbxPrefix.SelectedIndex = pTeacher.PrefixId
+            ' The prefix is picked by its id (the ValueMember), not by its list position.
+            cbxPrefix.SelectedValue = pTeacher.PrefixId
             ' Keep this order. Setting the province fires its change handler, which rebinds the
             ' amphur list. Setting the amphur then rebinds the district list. Each value must be
             ' set after its parent list has reloaded.

@@ -53,6 +53,7 @@ Public Class FrmPrefix
         m_nCurrentPrefixId = 0
         txtPrefixCode.Text = ""
         txtPrefixName.Text = ""
+        chkOnlyStudent.Checked = False
     End Sub
 
     Public Sub DeleteData()

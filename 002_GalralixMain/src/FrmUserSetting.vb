@@ -49,7 +49,7 @@ Public Class FrmUserSetting
         Dim curUser As User = DataAccess.GetUserByUserId(nUserId)
         If Not IsNothing(curUser) Then
             txtUserCode.Text = String.Format("{0:000000}", curUser.UserId)
-            cbxPrefix.SelectedIndex = curUser.PrefixId
+            cbxPrefix.SelectedValue = curUser.PrefixId
             txtFirstName.Text = curUser.FirstName
             txtLastName.Text = curUser.LastName
             txtIdCard.Text = curUser.IdCard
