@@ -8,6 +8,11 @@ Public Class ManageDataTests
         pList.Items(nIndex).Selected = True
     End Sub
 
+    ' Picks the row whose Tag holds the id: the list shows the newest first.
+    Private Shared Sub PickTagged(ByVal pList As ListView, ByVal nId As Integer)
+        Pick(pList, pList.Items.Cast(Of ListViewItem).ToList().FindIndex(Function(i) CInt(i.Tag) = nId))
+    End Sub
+
     Private Shared Sub ChooseAddress(ByVal pProvince As ComboBox, ByVal pAmphur As ComboBox, ByVal pDistrict As ComboBox)
         pProvince.SelectedIndex = 1
         pAmphur.SelectedIndex = 1
@@ -148,14 +153,14 @@ Public Class ManageDataTests
 
         ' A blank password keeps the old one.
         pScreen.btnClear.PerformClick()
-        Pick(pScreen.LstUser, pScreen.LstUser.Items.Cast(Of ListViewItem).ToList().FindIndex(Function(i) CInt(i.Tag) = pUser.UserId))
+        PickTagged(pScreen.LstUser, pUser.UserId)
         Assert.Equal("malee", pScreen.txtUserName.Text)
         pScreen.txtFirstName.Text = "มาลีวรรณ"
         pScreen.txtPassword.Text = ""
         pScreen.btnSave.PerformClick()
         Assert.Equal("มาลีวรรณ", DataAccess.Authenticate("malee", "secret").FirstName)
 
-        Pick(pScreen.LstUser, pScreen.LstUser.Items.Cast(Of ListViewItem).ToList().FindIndex(Function(i) CInt(i.Tag) = pUser.UserId))
+        PickTagged(pScreen.LstUser, pUser.UserId)
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetUserByUserId(pUser.UserId))
     End Sub
@@ -165,7 +170,7 @@ Public Class ManageDataTests
         DataAccess.DeletePrefixByPrefixId(2)
         Dim nUser As Integer = DataAccess.AddUser(New User With {.PrefixId = 4, .FirstName = "มาลี", .LastName = "ศรีสุข", .IdCard = "3100000000002", .UserName = "malee", .Password = "secret"})
         Dim pUsers As FrmUserSetting = Open(Of FrmUserSetting)(Main.ToolStripMenuItemUserSetting)
-        Pick(pUsers.LstUser, pUsers.LstUser.Items.Cast(Of ListViewItem).ToList().FindIndex(Function(i) CInt(i.Tag) = nUser))
+        PickTagged(pUsers.LstUser, nUser)
         Assert.Equal("นาง", pUsers.cbxPrefix.Text)
         pUsers.txtFirstName.Text = "มาลีวรรณ"
         pUsers.btnSave.PerformClick()
