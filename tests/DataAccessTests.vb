@@ -31,7 +31,27 @@ Public Class DataAccessTests
         DataAccess.AddTeacher(New Teacher With {.FirstName = "สมชาย", .LastName = "ใจดี", .Address = "", .ContactNumber = "",
                                                 .PrefixId = 3, .ProvinceId = 1, .AmphurId = 1, .DistrictId = 1})
         Dim pRow As DataRow = DataAccess.GetTeacherDropdownDs().Tables(0).Rows(0)
-        Assert.Equal("สมชายใจดี", pRow("TeacherFullName"))
+        Assert.Equal("สมชาย ใจดี", pRow("TeacherFullName"))
+    End Sub
+
+    <Fact>
+    Public Sub YearlyOffenceCountsCoverOnlyThatYear()
+        Dim nLate As Integer = DataAccess.AddMisconductCategory(New MisconductCategory With {.MisconductCategoryName = "มาสาย", .MisconductCategoryPoint = 5})
+        For Each tDay As Date In {New Date(2025, 12, 31, 16, 0, 0), New Date(2026, 1, 1), New Date(2026, 12, 31, 8, 0, 0), New Date(2027, 1, 1)}
+            DataAccess.AddMisconductCategoryTransaction(New MisconductCategoryTransaction With {.MisconductCategoryId = nLate, .UserId = 1,
+                .MisconductCategoryDate = tDay, .MisconductCategoryYear = "2569", .MisconductCategoryTerm = "1", .StudentId = 1})
+        Next
+        Assert.Equal(2, CInt(DataAccess.GetReportByGraph2(2026).Tables(0).Rows(0)("TotalStudent")))
+    End Sub
+
+    <Fact>
+    Public Sub AppointmentRowWithoutADateReadsAsNoDate()
+        Dim pTable As New DataTable
+        For Each sColumn As String In {"AppId", "PatientId", "Remark", "AppDate", "AppTime", "AppStatus", "AppType", "Year", "Grade"}
+            pTable.Columns.Add(sColumn)
+        Next
+        Dim pRow As DataRow = pTable.Rows.Add(1, 2, "", DBNull.Value, "09 : 30", 0, 1, 2569, 1)
+        Assert.Equal(Date.MinValue, New Appointment(pRow).AppointmentDate)
     End Sub
 
     <Fact>

@@ -124,10 +124,8 @@ Public Class Appointment
         m_nStudentId = DataManager.ConvertToInteger(dr("PatientId"), 0)
         m_sRemark = DataManager.ConvertToString(dr("Remark"), "")
 
-        ' The date goes through its text form, so a null arrives as an empty string and a DateTime
-        ' value arrives as text in the current culture's format. Unlike the other fields, no
-        ' default is passed here.
-        m_tAppointmentDate = DataManager.ConvertToDateTime(CStr(dr("AppDate").ToString))
+        ' A null date gives the default date, Date.MinValue.
+        m_tAppointmentDate = DataManager.ConvertToDateTime(dr("AppDate"))
         m_tAppointmentTime = DataManager.ConvertToString(dr("AppTime"), "")
         m_nAppStatus = DataManager.ConvertToInteger(dr("AppStatus"), 0)
         m_nAppType = DataManager.ConvertToInteger(dr("AppType"), 0)

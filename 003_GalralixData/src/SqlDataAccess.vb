@@ -394,7 +394,7 @@ Public Class SqlDataAccess
         Dim sSQL As String
         sSQL = "SELECT " & _
                 "TeacherId, " & _
-                "TeacherFirstName + '' + TeacherLastName As TeacherFullName " & _
+                "TeacherFirstName + ' ' + TeacherLastName As TeacherFullName " & _
                 "FROM Teacher " & _
                 "ORDER BY TeacherFirstName"
 
@@ -1314,7 +1314,7 @@ Public Class SqlDataAccess
         Dim sSQL As String
         sSQL = "SELECT " & _
                 "ParentId, " & _
-                "FirstName + '' + LastName As ParentFullName " & _
+                "FirstName + ' ' + LastName As ParentFullName " & _
                 "FROM Parent " & _
                 "ORDER BY ParentId"
 
@@ -2156,11 +2156,14 @@ Public Class SqlDataAccess
                 " COUNT(b.StudentId) AS TotalStudent " & _
                 " FROM MisconductCategory cat " & _
                 " JOIN MisconductCategoryTransaction b ON b.MisconductCategoryId = cat.MisconductCategoryId " & _
+                " WHERE b.MisconductCategoryDate BETWEEN @FromDate AND @ToDate " & _
                 " GROUP BY cat.MisconductCategoryId, cat.MisconductCategoryName, " & _
                 " cat.MisconductCategoryPoint  ORDER BY cat.MisconductCategoryPoint"
 
 
-        Return SqlHelper.ExecuteDataset(ConnectionString, CommandType.Text, sSQL)
+        Return SqlHelper.ExecuteDataset(ConnectionString, CommandType.Text, sSQL, _
+                                        New SqlParameter("@FromDate", sFromDate), _
+                                        New SqlParameter("@ToDate", sToDate))
     End Function
 
     Public Function InsertAppointment(ByVal pObj As Appointment) As Integer
