@@ -40,6 +40,11 @@ Public Class BehaviourTests
         Dim pScreen As FrmStudentAction = Open(Of FrmStudentAction)(Main.TsbStudentAction)
         pScreen.btnSave.PerformClick()
         Assert.Equal("กรุณาเลือกรายชื่อนักเรียนก่อน", Dialogs.LastMessage)
+        ' The picker's list of every student puts each code under its code header.
+        Using pPicker As New DlgShowStudent
+            pPicker.SelectedStudent()
+            Assert.Equal({"|6001", "|6002"}, pPicker.LstItem.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).ToArray())
+        End Using
 
         PickStudents("600", pScreen.btnSearchStudent)
         Assert.Equal({"6002", "6001"}, pScreen.lstStudent.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())

@@ -20,6 +20,7 @@ Public Class LoginTests
             ' Logging out brings the same dialog back empty, and logging in again works.
             Dim sLeftOver As String = Nothing
             Dim nLoggedOut As Integer = -1
+            pMain.ToolStripMenuItemClass.PerformClick()
             pDialogs.Then(Of DlgLogin)(Sub(d)
                                            sLeftOver = d.txtUserName.Text & d.txtPassWord.Text
                                            nLoggedOut = GlobalData.nCurrentUserId
@@ -30,6 +31,8 @@ Public Class LoginTests
             pMain.tsLogout.PerformClick()
             Assert.Equal("", sLeftOver)
             Assert.Equal(0, nLoggedOut)
+            ' The screens the last user left open are closed.
+            Assert.Empty(pMain.MdiChildren)
             Assert.True(pMain.Visible)
             Assert.Equal("admin '' ผู้ใช้ระบบ ", pMain.tsStatusLoggedName.Text)
             pMain.Dispose()

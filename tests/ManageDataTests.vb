@@ -8,6 +8,12 @@ Public Class ManageDataTests
         pList.Items(nIndex).Selected = True
     End Sub
 
+    ' Picks the row, then clicks empty list space: the fields keep the row, the list has no selection.
+    Private Shared Sub PickThenDeselect(ByVal pList As ListView, ByVal nIndex As Integer)
+        Pick(pList, nIndex)
+        pList.SelectedItems.Clear()
+    End Sub
+
     ' Picks the row whose Tag holds the id: the list shows the newest first.
     Private Shared Sub PickTagged(ByVal pList As ListView, ByVal nId As Integer)
         Pick(pList, pList.Items.Cast(Of ListViewItem).ToList().FindIndex(Function(i) CInt(i.Tag) = nId))
@@ -26,14 +32,16 @@ Public Class ManageDataTests
         Assert.Equal(0, DataAccess.GetParentDs().Tables(0).Rows.Count)
         pScreen.cbxPrefix.SelectedIndex = 1
         pScreen.txtFirstName.Text = "สมศักดิ์"
-        pScreen.txtLastName.Text = "รักเรียน"
+        TypeInto(pScreen.txtLastName, "ศรีสุขสวัสดิ์วงศ์")
         pScreen.txtIdCard.Text = "3100000000003"
         pScreen.txtPhone.Text = "0812345678"
         pScreen.txtOccupation.Text = "ค้าขาย"
+        TypeInto(pScreen.txtWork, "ตลาดสดเทศบาลนครเชียงใหม่")
         ChooseAddress(pScreen.cbxProvince, pScreen.cbxAmphur, pScreen.cbxDistrict)
         pScreen.btnSave.PerformClick()
         Assert.Equal("บันทึกข้อมูลเรียบร้อย", Dialogs.LastMessage)
-        Assert.Equal("ค้าขาย", DataAccess.GetParentByParentId(1).Job)
+        Dim pParent As Parent = DataAccess.GetParentByParentId(1)
+        Assert.Equal({"ศรีสุขสวัสดิ์วงศ์", "ค้าขาย", "ตลาดสดเทศบาลนครเชียงใหม่"}, {pParent.LastName, pParent.Job, pParent.Location})
 
         Pick(pScreen.lstParent, 0)
         Assert.Equal("สมศักดิ์", pScreen.txtFirstName.Text)
@@ -46,9 +54,10 @@ Public Class ManageDataTests
         pScreen.btnSearchParent.PerformClick()
         Assert.Equal(1, pScreen.lstParent.Items.Count)
 
-        Pick(pScreen.lstParent, 0)
+        PickThenDeselect(pScreen.lstParent, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetParentByParentId(1))
+        Assert.Empty(pScreen.lstParent.Items)
     End Sub
 
     <Fact>
@@ -56,7 +65,7 @@ Public Class ManageDataTests
         Dim pScreen As FrmManageTeacher = Open(Of FrmManageTeacher)(Main.ToolStripMenuItemAj)
         pScreen.txtFirstName.Text = "สมชาย"
         pScreen.txtLastName.Text = "ใจดี"
-        pScreen.txtAddress.Text = "10 ถนนนิมมานเหมินท์"
+        TypeInto(pScreen.txtAddress, "10 ถนนนิมมานเหมินท์")
         pScreen.txtContactNumber.Text = "0899999999"
         pScreen.cbxPrefix.SelectedIndex = 3
         pScreen.cbxProvince.SelectedIndex = 2
@@ -68,6 +77,7 @@ Public Class ManageDataTests
         pScreen.btnSave.PerformClick()
         Dim pTeacher As Teacher = DataAccess.GetTeacherByTeacherId(1)
         Assert.Equal({2, 3, 6}, {pTeacher.ProvinceId, pTeacher.AmphurId, pTeacher.DistrictId})
+        Assert.Equal("10 ถนนนิมมานเหมินท์", pTeacher.Address)
 
         Pick(pScreen.lstTeacher, 0)
         Assert.Equal("พระสิงห์", pScreen.cbxDistrict.Text)
@@ -75,9 +85,10 @@ Public Class ManageDataTests
         pScreen.btnSave.PerformClick()
         Assert.Equal("ใจงาม", DataAccess.GetTeacherByTeacherId(1).LastName)
 
-        Pick(pScreen.lstTeacher, 0)
+        PickThenDeselect(pScreen.lstTeacher, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetTeacherByTeacherId(1))
+        Assert.Empty(pScreen.lstTeacher.Items)
     End Sub
 
     <Fact>
@@ -117,9 +128,10 @@ Public Class ManageDataTests
         Assert.Equal("โรงเรียนวัดตัวอย่าง", DataAccess.GetSchoolBySchoolId(1).SchoolName)
 
         ' School 1 and the seed user 1 share an id: deleting the school leaves the user.
-        Pick(pScreen.lstSchool, 0)
+        PickThenDeselect(pScreen.lstSchool, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetSchoolBySchoolId(1))
+        Assert.Empty(pScreen.lstSchool.Items)
         Assert.NotNull(DataAccess.GetUserByUserId(1))
     End Sub
 
@@ -161,8 +173,10 @@ Public Class ManageDataTests
         Assert.Equal("มาลีวรรณ", DataAccess.Authenticate("malee", "secret").FirstName)
 
         PickTagged(pScreen.LstUser, pUser.UserId)
+        pScreen.LstUser.SelectedItems.Clear()
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetUserByUserId(pUser.UserId))
+        Assert.Equal(1, pScreen.LstUser.Items.Count)
     End Sub
 
     <Fact>
@@ -210,15 +224,20 @@ Public Class ManageDataTests
         pScreen.btnSavePrefix.PerformClick()
         Assert.False(DataAccess.GetPrefixByPrefixId(7).OnlyStudent)
 
-        Pick(pScreen.lstPrefix, 5)
+        PickThenDeselect(pScreen.lstPrefix, 5)
         pScreen.btnDeletePrefix.PerformClick()
         Assert.Null(DataAccess.GetPrefixByPrefixId(6))
+        Assert.Equal(6, pScreen.lstPrefix.Items.Count)
     End Sub
 
     <Fact>
     Public Sub GoodBehaviourCategoryIsAddedAfterClearInsteadOfOverwritingTheOpenedOne()
         Dim pScreen As FrmGoodBevhaved = Open(Of FrmGoodBevhaved)(Main.ToolStripMenuItemGoodSetting)
         pScreen.txtName.Text = "ช่วยงานโรงเรียน"
+        ' Pasted text passes the digit filter: it is refused, not saved or thrown.
+        pScreen.txtPoint.Text = "5 คะแนน"
+        pScreen.btnSave.PerformClick()
+        Assert.Equal("กรุณากรอกข้อมูลให้ครบก่อนทำการบันทึก", Dialogs.LastMessage)
         pScreen.txtPoint.Text = "5"
         pScreen.btnSave.PerformClick()
         Pick(pScreen.LstClass, 0)
@@ -234,9 +253,10 @@ Public Class ManageDataTests
         Assert.Equal("ช่วยงานโรงเรียน", DataAccess.GetGoodBehavedCategoryByGoodBehavedCategoryId(1).GoodBehavedCategoryName)
         Assert.Equal(2, DataAccess.GetGoodBehavedCategoryDs().Tables(0).Rows.Count)
 
-        Pick(pScreen.LstClass, 0)
+        PickThenDeselect(pScreen.LstClass, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Equal(1, DataAccess.GetGoodBehavedCategoryDs().Tables(0).Rows.Count)
+        Assert.Equal(1, pScreen.LstClass.Items.Count)
     End Sub
 
     <Fact>
@@ -248,12 +268,16 @@ Public Class ManageDataTests
         pScreen.txtPoint.Text = "5"
         pScreen.btnSave.PerformClick()
         Pick(pScreen.LstMisconductCategory, 0)
+        pScreen.txtPoint.Text = "99999999999"
+        pScreen.btnSave.PerformClick()
+        Assert.Equal("กรุณากรอกข้อมูลให้ครบก่อนทำการแก้ไข", Dialogs.LastMessage)
         pScreen.txtPoint.Text = "10"
         pScreen.btnSave.PerformClick()
         Assert.Equal(10, DataAccess.GetMisconductCategoryByMisconductCategoryId(1).MisconductCategoryPoint)
-        Pick(pScreen.LstMisconductCategory, 0)
+        PickThenDeselect(pScreen.LstMisconductCategory, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetMisconductCategoryByMisconductCategoryId(1))
+        Assert.Empty(pScreen.LstMisconductCategory.Items)
     End Sub
 
     <Fact>
@@ -263,7 +287,7 @@ Public Class ManageDataTests
         Dim nTeacher As Integer = DataAccess.AddTeacher(New Teacher With {.FirstName = "สมชาย", .LastName = "ใจดี", .Address = "", .ContactNumber = "", .PrefixId = 3})
         For Each sCode As String In {"6001", "6002"}
             DataAccess.AddStudent(New Student With {.StudentCode = sCode, .IdCard = "", .PrefixId = 1, .FirstName = "นักเรียน" & sCode, .LastName = "", .Sex = "Male",
-                                  .Birthday = New Date(2013, 5, 1), .Address = "", .Zipcode = "", .Blood = "O", .MedicalProblem = "", .DoilyPocketMoney = "",
+                                  .Birthday = New Date(2013, 5, 1), .Address = "", .Zipcode = "", .PhoneNumber = "", .Blood = "O", .MedicalProblem = "", .DoilyPocketMoney = "",
                                   .LearningProblem = "", .Year = 2568, .ClassId = nFrom, .Term = 2, .TeacherId = nTeacher})
         Next
         Dim pScreen As FrmMoveStudent = Open(Of FrmMoveStudent)(Main.ToolStripMenuItemMoveStudentSetting)
@@ -281,11 +305,14 @@ Public Class ManageDataTests
         Assert.Equal({2569, nTo, 1}, {pMoved.Year, pMoved.ClassId, pMoved.Term})
         Assert.Equal(nFrom, DataAccess.GetStudentByStudentCode(6002).ClassId)
 
-        ' The selected row is the one Delete removes; Clear empties the list; Close closes.
-        pScreen.btnSearchStudent.PerformClick()
-        Pick(pScreen.lstStudent, 0)
+        ' Loading lists the searched year and class only; the opened row is the one Delete
+        ' removes; Clear empties the list; Close closes.
+        pScreen.LoadStudentData()
+        Assert.Equal({"6002"}, pScreen.lstStudent.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        PickThenDeselect(pScreen.lstStudent, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Null(DataAccess.GetStudentByStudentCode(6002))
+        Assert.Empty(pScreen.lstStudent.Items)
         pScreen.btnSearchStudent.PerformClick()
         pScreen.btnClear.PerformClick()
         Assert.Empty(pScreen.lstStudent.Items)

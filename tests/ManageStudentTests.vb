@@ -31,7 +31,7 @@ Public Class ManageStudentTests
         pScreen.btnSave.PerformClick()
         Assert.Equal("บันทึกข้อมูลเรียบร้อย", Dialogs.LastMessage)
         Dim pStudent As Student = DataAccess.GetStudentByStudentCode(6001)
-        Assert.Equal("1 หมู่ 1", pStudent.Address)
+        Assert.Equal({"1 หมู่ 1", "0812345678"}, {pStudent.Address, pStudent.PhoneNumber})
         ' The save clears the form, the blood group too.
         Assert.Null(pScreen.cbxBlood.SelectedItem)
         Dim pJunior As ScoreJunior = DataAccess.GetScoreJuniorByIdAndGrade(pStudent.StudentId, 1)
@@ -63,8 +63,10 @@ Public Class ManageStudentTests
         pScreen.btnSearchStudent.PerformClick()
         Assert.Equal(0, pScreen.lstStudent.Items.Count)
 
+        ' Opened, then the list searched again: Delete still removes it.
         pScreen.LoadStudentData()
         pScreen.lstStudent.Items(0).Selected = True
+        pScreen.btnSearchStudent.PerformClick()
         pScreen.btnDelete.PerformClick()
         Assert.Equal("เสร็จสิ้นการลบข้อมูล", Dialogs.LastMessage)
         Assert.Null(DataAccess.GetStudentByStudentId(pStudent.StudentId))

@@ -27,6 +27,14 @@ Public MustInherit Class ProgramSession
         Return Main.MdiChildren.OfType(Of T)().Single()
     End Function
 
+    ''' <summary>Types the text key by key, as a user does: the box's key filter and length limit apply.</summary>
+    Protected Shared Sub TypeInto(ByVal pBox As TextBox, ByVal sText As String)
+        Dim pWndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each c As Char In sText
+            pWndProc.Invoke(pBox, {Message.Create(pBox.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
     Public Overrides Sub Dispose()
         Dialogs.Dispose()
         Main.Dispose()
@@ -42,7 +50,7 @@ Public Module SchoolData
     Public Function AddStudent(ByVal pData As Galralix.Data.SqlDataAccess, ByVal sCode As String, ByVal nClassId As Integer, ByVal nTeacherId As Integer,
                                Optional ByVal nYear As Integer = 2569, Optional ByVal nParentId As Integer = 0) As Integer
         Dim nId As Integer = pData.AddStudent(New Student With {.StudentCode = sCode, .IdCard = "", .PrefixId = 1, .FirstName = "นักเรียน" & sCode,
-            .LastName = "สกุล" & sCode, .Sex = "Male", .Birthday = New Date(2012, 5, 1), .Address = "", .Zipcode = "", .Blood = "O", .MedicalProblem = "",
+            .LastName = "สกุล" & sCode, .Sex = "Male", .Birthday = New Date(2012, 5, 1), .Address = "", .Zipcode = "", .PhoneNumber = "", .Blood = "O", .MedicalProblem = "",
             .DoilyPocketMoney = "", .LearningProblem = "", .Year = nYear, .ClassId = nClassId, .Term = 1, .TeacherId = nTeacherId, .ParentId = nParentId})
         pData.AddScoreJunior(New ScoreJunior With {.Grade = 1, .StudentId = nId, .TotalBadPoint = 100, .TotalGoodPoint = 0})
         pData.AddScoreSenior(New ScoreSenior With {.Grade = 2, .StudentId = nId, .TotalBadPoint = 100, .TotalGoodPoint = 0})

@@ -46,6 +46,10 @@ Public Class ReportTests
         pScreen.btnShowReport.PerformClick()
         Assert.Equal("กรุณาเลือกช่วงชั้น", Dialogs.LastMessage)
         pScreen.cbxMainClass.SelectedItem = "ม.ต้น"
+        ' Pasted text, no such student: a warning, not a crash.
+        pScreen.txtStudentCode.Text = "60O1"
+        pScreen.btnShowReport.PerformClick()
+        Assert.Equal("ไม่มีข้อมูลที่ค้นหา กรุณาทำการค้นหาใหม่", Dialogs.LastMessage)
         pScreen.txtStudentCode.Text = "6001"
         pScreen.btnShowReport.PerformClick()
         Dim pShown As Tuple(Of DataTable, String) = Shown(pScreen.reportViewer)
@@ -66,6 +70,9 @@ Public Class ReportTests
         Next
         Dim pScreen As FrmReportStudentPortfolio = Open(Of FrmReportStudentPortfolio)(Main.ToolStripMenuItemReportScoreHistoryStudent)
         pScreen.cbxMainClass.SelectedItem = "ม.ต้น"
+        pScreen.txtStudentCode.Text = "7777"
+        pScreen.btnShowReport.PerformClick()
+        Assert.Equal("ไม่มีข้อมูลที่ค้นหา กรุณาทำการค้นหาใหม่", Dialogs.LastMessage)
         pScreen.txtStudentCode.Text = "6001"
         pScreen.btnShowReport.PerformClick()
         Dim pShown As Tuple(Of DataTable, String) = Shown(pScreen.reportViewer)

@@ -95,16 +95,15 @@ Public Class Student
         End Set
     End Property
     ''' <summary>
-    ''' Kept as an Integer, so the value can hold no leading zero and no number above
-    ''' 2,147,483,647.
+    ''' Kept as text, so a leading zero stays.
     ''' </summary>
-    Private m_nPhoneNumber As Integer
-    Public Property PhoneNumber() As Integer
+    Private m_sPhoneNumber As String
+    Public Property PhoneNumber() As String
         Get
-            Return m_nPhoneNumber
+            Return m_sPhoneNumber
         End Get
-        Set(ByVal value As Integer)
-            m_nPhoneNumber = value
+        Set(ByVal value As String)
+            m_sPhoneNumber = value
         End Set
     End Property
     Private m_sBlood As String
@@ -271,9 +270,7 @@ Public Class Student
         ' DateTime.Now passed as the second argument, rather than a direct Convert call.
         m_dBirthday = DataManager.ConvertToDateTime(dr("Birthday"), DateTime.Now)
         m_sZipcode = Convert.ToString(dr("Zipcode"))
-        ' A text value such as "0812345678" becomes 812345678 and loses its leading zero.
-        ' Anything above 2,147,483,647 throws OverflowException.
-        m_nPhoneNumber = Convert.ToInt32(dr("Phone"))
+        m_sPhoneNumber = Convert.ToString(dr("Phone"))
         m_sBlood = Convert.ToString(dr("BloodGroup"))
         m_sMedicalProblem = Convert.ToString(dr("MedicalProblem"))
         m_sDoilyPocketMoney = Convert.ToString(dr("DoilyPocketMoney"))

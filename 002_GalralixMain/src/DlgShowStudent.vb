@@ -115,9 +115,10 @@ Public Class DlgShowStudent
         Dim newLstItem As ListViewItem
         Dim drStudent As DataRow
         For Each drStudent In dsStudent.Tables(0).Rows
-            ' Rows added here carry only code and name, are not checked, and leave the remaining
-            ' columns empty.
-            newLstItem = New ListViewItem(drStudent("StudentCode").ToString())
+            ' Rows added here carry only code and name, under their headers after the blank
+            ' checkbox column, are not checked, and leave the remaining columns empty.
+            newLstItem = New ListViewItem("")
+            newLstItem.SubItems.Add(drStudent("StudentCode").ToString())
             newLstItem.SubItems.Add(String.Format("{0}  {1}", drStudent("FirstName").ToString(), drStudent("LastName").ToString()))
             newLstItem.Tag = drStudent("StudentId")
 

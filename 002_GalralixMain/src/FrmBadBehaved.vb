@@ -63,8 +63,12 @@ Public Class FrmBadBehaved
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 If DataAccess.DeleteMisconductCategoryByMisconductCategoryId(BLL.DataManager.ConvertToInteger(m_nCurrentMisconductCategoryId)) > 0 Then
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' Removes the row from the list directly instead of reloading.
-                    LstMisconductCategory.Items.Remove(LstMisconductCategory.SelectedItems(0))
+                    ' Removes the selected row from the list directly; with no selection the list is reloaded.
+                    If LstMisconductCategory.SelectedItems.Count > 0 Then
+                        LstMisconductCategory.Items.Remove(LstMisconductCategory.SelectedItems(0))
+                    Else
+                        LoadData()
+                    End If
                     ClearControlsData()
                 Else
                     MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -74,9 +78,9 @@ Public Class FrmBadBehaved
     End Sub
 
     Public Sub SaveData()
-        ' Both fields must be filled in; with the digit filter on txtPoint, the CInt below gets
-        ' only digits.
-        If txtName.Text = "" Or txtPoint.Text = "" Then
+        ' Both fields must be filled in, the point as a whole number, so the CInt below cannot
+        ' fail on text pasted past the digit filter.
+        If txtName.Text = "" Or Not Integer.TryParse(txtPoint.Text, Nothing) Then
             MessageBox.Show("กรุณากรอกข้อมูลให้ครบก่อนทำการบันทึก", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
@@ -102,7 +106,7 @@ Public Class FrmBadBehaved
             MessageBox.Show("ไม่พบข้อมูล กรุณาลองใหม่อีกครั้ง", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         ElseIf LstMisconductCategory.SelectedItems.Count = 0 Then
             MessageBox.Show("เลือกรายการที่ต้องการแก้ไขก่อน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        ElseIf txtName.Text = "" Or txtPoint.Text = "" Then
+        ElseIf txtName.Text = "" Or Not Integer.TryParse(txtPoint.Text, Nothing) Then
             MessageBox.Show("กรุณากรอกข้อมูลให้ครบก่อนทำการแก้ไข", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtPoint.Select()
         Else

@@ -88,9 +88,13 @@ Public Class FrmGoodBevhaved
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 If DataAccess.DeleteGoodBehavedCategoryByGoodBehavedCategoryId(DataManager.ConvertToInteger(m_nGoodBehavedCategoryId)) > 0 Then
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' Only the selected row is removed locally; the list is not reloaded from the
+                    ' The selected row is removed locally; with no selection the list is reloaded from the
                     ' database.
-                    LstClass.Items.Remove(LstClass.SelectedItems(0))
+                    If LstClass.SelectedItems.Count > 0 Then
+                        LstClass.Items.Remove(LstClass.SelectedItems(0))
+                    Else
+                        LoadClassData()
+                    End If
                     ClearControlsData()
                     m_nGoodBehavedCategoryId = 0
                 Else
@@ -102,7 +106,7 @@ Public Class FrmGoodBevhaved
     End Sub
 
     Public Sub SaveData()
-        If txtName.Text = "" Or txtPoint.Text = "" Then
+        If txtName.Text = "" Or Not Integer.TryParse(txtPoint.Text, Nothing) Then
             MessageBox.Show("กรุณากรอกข้อมูลให้ครบก่อนทำการบันทึก", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -134,7 +138,7 @@ Public Class FrmGoodBevhaved
             Exit Sub
         End If
 
-        If txtName.Text = "" Or txtPoint.Text = "" Then
+        If txtName.Text = "" Or Not Integer.TryParse(txtPoint.Text, Nothing) Then
             MessageBox.Show("กรุณากรอกข้อมูลให้ครบก่อนทำการแก้ไข", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtPoint.Select()
             Exit Sub

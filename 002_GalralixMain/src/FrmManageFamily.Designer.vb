@@ -314,7 +314,7 @@ Partial Class FrmManageFamily
         '
         Me.txtWork.BackColor = System.Drawing.Color.White
         Me.txtWork.Location = New System.Drawing.Point(100, 310)
-        Me.txtWork.MaxLength = 13
+        Me.txtWork.MaxLength = 200
         Me.txtWork.Name = "txtWork"
         Me.txtWork.Size = New System.Drawing.Size(220, 20)
         Me.txtWork.TabIndex = 10
@@ -323,7 +323,7 @@ Partial Class FrmManageFamily
         '
         Me.txtOccupation.BackColor = System.Drawing.Color.White
         Me.txtOccupation.Location = New System.Drawing.Point(100, 287)
-        Me.txtOccupation.MaxLength = 13
+        Me.txtOccupation.MaxLength = 100
         Me.txtOccupation.Name = "txtOccupation"
         Me.txtOccupation.Size = New System.Drawing.Size(219, 20)
         Me.txtOccupation.TabIndex = 9
@@ -341,7 +341,7 @@ Partial Class FrmManageFamily
         '
         Me.txtLastName.BackColor = System.Drawing.Color.White
         Me.txtLastName.Location = New System.Drawing.Point(325, 73)
-        Me.txtLastName.MaxLength = 13
+        Me.txtLastName.MaxLength = 100
         Me.txtLastName.Name = "txtLastName"
         Me.txtLastName.Size = New System.Drawing.Size(161, 20)
         Me.txtLastName.TabIndex = 3
@@ -369,7 +369,7 @@ Partial Class FrmManageFamily
         '
         Me.txtFirstName.BackColor = System.Drawing.Color.White
         Me.txtFirstName.Location = New System.Drawing.Point(100, 73)
-        Me.txtFirstName.MaxLength = 13
+        Me.txtFirstName.MaxLength = 100
         Me.txtFirstName.Name = "txtFirstName"
         Me.txtFirstName.Size = New System.Drawing.Size(161, 20)
         Me.txtFirstName.TabIndex = 2

@@ -350,9 +350,13 @@ Public Class FrmManageFamily
             ' message instead.
             If DataAccess.DeleteParentByParentId(DataManager.ConvertToInteger(m_nCurrentParentId)) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' The deleted row is removed from the list directly instead of reloading the whole
-                ' list.
-                lstParent.Items.Remove(lstParent.SelectedItems(0))
+                ' The selected row is removed from the list directly instead of reloading the whole
+                ' list; with no selection the list is reloaded.
+                If lstParent.SelectedItems.Count > 0 Then
+                    lstParent.Items.Remove(lstParent.SelectedItems(0))
+                Else
+                    LoadParentData()
+                End If
                 ClearControlsData()
             Else
                 MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -163,7 +163,7 @@ Public Class FrmManageStudentHistory
         objStudent.AmphurId = cbxAmphur.SelectedValue
         objStudent.DistrictId = cbxDistrict.SelectedValue
         objStudent.Zipcode = txtZipcode.Text
-        objStudent.PhoneNumber = DataManager.ConvertToInteger(txtPhoneNumber.Text, 0)
+        objStudent.PhoneNumber = txtPhoneNumber.Text
         objStudent.Blood = cbxBlood.SelectedItem
         objStudent.MedicalProblem = txtMedicalProblem.Text
         objStudent.DoilyPocketMoney = txtDoilyPocketMoney.Text
@@ -287,7 +287,7 @@ Public Class FrmManageStudentHistory
         objStudentEdit.AmphurId = cbxAmphur.SelectedValue
         objStudentEdit.DistrictId = cbxDistrict.SelectedValue
         objStudentEdit.Zipcode = txtZipcode.Text
-        objStudentEdit.PhoneNumber = DataManager.ConvertToInteger(txtPhoneNumber.Text, 0)
+        objStudentEdit.PhoneNumber = txtPhoneNumber.Text
         objStudentEdit.Blood = cbxBlood.SelectedItem
         objStudentEdit.MedicalProblem = txtMedicalProblem.Text
         objStudentEdit.DoilyPocketMoney = txtDoilyPocketMoney.Text
@@ -345,7 +345,7 @@ Public Class FrmManageStudentHistory
 
     ''' <summary>
     ''' Deletion works on the current id and the selected list row. The student row is deleted
-    ''' first, then the junior score rows for the same id.
+    ''' first, then the junior and senior score rows for the same id.
     ''' </summary>
     Public Sub DeleteData()
         If m_nCurrentStudentId = 0 Then
@@ -356,10 +356,15 @@ Public Class FrmManageStudentHistory
                 Try
                     DataAccess.DeleteByStudentId(DataManager.ConvertToInteger(m_nCurrentStudentId))
                     DataAccess.DeleteScoreJuniorByStudentId(m_nCurrentStudentId)
+                    DataAccess.DeleteScoreSeniorByStudentId(m_nCurrentStudentId)
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' Only the selected row is taken out of the list, so the list is not reloaded
-                    ' from the database.
-                    lstStudent.Items.Remove(lstStudent.SelectedItems(0))
+                    ' The selected row is taken out of the list; with no selection the list is
+                    ' reloaded from the database.
+                    If lstStudent.SelectedItems.Count > 0 Then
+                        lstStudent.Items.Remove(lstStudent.SelectedItems(0))
+                    Else
+                        LoadStudentData()
+                    End If
                     ClearControlsData()
                 Catch ex As Exception
                     MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -523,10 +528,10 @@ Public Class FrmManageStudentHistory
     End Sub
 
     Private Sub txtIdCard_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIdCard.KeyPress
-        ' Characters with codes 47 to 57 pass, which are '/' and the digits 0–9. Backspace (8) is
+        ' Characters with codes 48 to 57 pass, which are the digits 0–9. Backspace (8) is
         ' allowed as well, and every other key is dropped. The same rule is used for the ID card,
         ' zipcode, phone, pocket money and code boxes.
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             If Asc(e.KeyChar) = 8 Then
                 e.Handled = False
             Else
@@ -536,7 +541,7 @@ Public Class FrmManageStudentHistory
     End Sub
 
     Private Sub txtZipcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtZipcode.KeyPress
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             If Asc(e.KeyChar) = 8 Then
                 e.Handled = False
             Else
@@ -546,7 +551,7 @@ Public Class FrmManageStudentHistory
     End Sub
 
     Private Sub txtPhoneNumber_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPhoneNumber.KeyPress
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             If Asc(e.KeyChar) = 8 Then
                 e.Handled = False
             Else
@@ -556,7 +561,7 @@ Public Class FrmManageStudentHistory
     End Sub
 
     Private Sub txtDoilyPocketMoney_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDoilyPocketMoney.KeyPress
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             If Asc(e.KeyChar) = 8 Then
                 e.Handled = False
             Else
@@ -640,7 +645,7 @@ Public Class FrmManageStudentHistory
     End Sub
 
     Private Sub txtCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCode.KeyPress
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             If Asc(e.KeyChar) = 8 Then
                 e.Handled = False
             Else

@@ -303,7 +303,7 @@ Partial Class FrmManageTeacher
         '
         Me.txtAddress.BackColor = System.Drawing.Color.White
         Me.txtAddress.Location = New System.Drawing.Point(110, 140)
-        Me.txtAddress.MaxLength = 13
+        Me.txtAddress.MaxLength = 500
         Me.txtAddress.Multiline = True
         Me.txtAddress.Name = "txtAddress"
         Me.txtAddress.Size = New System.Drawing.Size(203, 40)
@@ -332,7 +332,7 @@ Partial Class FrmManageTeacher
         '
         Me.txtLastName.BackColor = System.Drawing.Color.White
         Me.txtLastName.Location = New System.Drawing.Point(110, 94)
-        Me.txtLastName.MaxLength = 13
+        Me.txtLastName.MaxLength = 100
         Me.txtLastName.Name = "txtLastName"
         Me.txtLastName.Size = New System.Drawing.Size(203, 20)
         Me.txtLastName.TabIndex = 3
@@ -341,7 +341,7 @@ Partial Class FrmManageTeacher
         '
         Me.txtFirstName.BackColor = System.Drawing.Color.White
         Me.txtFirstName.Location = New System.Drawing.Point(110, 71)
-        Me.txtFirstName.MaxLength = 13
+        Me.txtFirstName.MaxLength = 100
         Me.txtFirstName.Name = "txtFirstName"
         Me.txtFirstName.Size = New System.Drawing.Size(203, 20)
         Me.txtFirstName.TabIndex = 2

@@ -139,10 +139,12 @@ Public Class FrmManageTeacher
         ElseIf MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
             If DataAccess.DeleteTeacherByTeacherId(DataManager.ConvertToInteger(m_nCurrentTeacherId)) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' Only the list row is removed, so there is no reload from the database after a
-                ' delete.
+                ' The selected list row is removed; with no selection the list is reloaded from
+                ' the database.
                 If lstTeacher.SelectedItems.Count > 0 Then
                     lstTeacher.Items.Remove(lstTeacher.SelectedItems(0))
+                Else
+                    LoadTeacherData()
                 End If
                 ClearControlsData()
             Else

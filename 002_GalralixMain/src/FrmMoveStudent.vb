@@ -75,7 +75,7 @@ Public Class FrmMoveStudent
         Dim nSearchYear As Integer = DataManager.ConvertToInteger(txtSearchYear.Text, 0)
         Dim nClassId As Integer = DataManager.ConvertToInteger(cbxSearchClass.SelectedValue, 0)
 
-        Dim ds As DataSet = DataAccess.GetStudentWithFilter("")
+        Dim ds As DataSet = DataAccess.GetStudentWithFilter(String.Format(" WHERE Student.Year = {0} AND Student.ClassId = {1} ORDER BY Student.StudentId", nSearchYear, nClassId))
         lstStudent.Items.Clear()
         For Each drStudent As DataRow In ds.Tables(0).Rows
             AddDataToListView(drStudent)
@@ -155,8 +155,13 @@ Public Class FrmMoveStudent
             Try
                 DataAccess.DeleteByStudentId(DataManager.ConvertToInteger(m_nCurrentStudentId))
                 DataAccess.DeleteScoreJuniorByStudentId(m_nCurrentStudentId)
+                DataAccess.DeleteScoreSeniorByStudentId(m_nCurrentStudentId)
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                lstStudent.Items.Remove(lstStudent.SelectedItems(0))
+                If lstStudent.SelectedItems.Count > 0 Then
+                    lstStudent.Items.Remove(lstStudent.SelectedItems(0))
+                Else
+                    LoadStudentData()
+                End If
 
             Catch ex As Exception
                 MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -68,8 +68,12 @@ Public Class FrmPrefix
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The selected row is the one the current id came from, so it is removed locally
-                ' without reloading the list.
-                lstPrefix.Items.Remove(lstPrefix.SelectedItems(0))
+                ' without reloading the list; with no selection the list is reloaded.
+                If lstPrefix.SelectedItems.Count > 0 Then
+                    lstPrefix.Items.Remove(lstPrefix.SelectedItems(0))
+                Else
+                    LoadPrefixData()
+                End If
                 ClearControlsData()
             Else
                 MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", _

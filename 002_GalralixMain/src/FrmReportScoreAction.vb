@@ -49,7 +49,11 @@ Public Class FrmReportScoreAction
             grade = 2
         End If
         Dim rptbad As New rptReportScoreAction
-        Dim pStudent As Student = DataAccess.GetStudentByStudentCode(CInt(txtStudentCode.Text))
+        Dim pStudent As Student = DataAccess.GetStudentByStudentCode(DataManager.ConvertToInteger(txtStudentCode.Text, 0))
+        If IsNothing(pStudent) Then
+            MessageBox.Show("ไม่มีข้อมูลที่ค้นหา กรุณาทำการค้นหาใหม่", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End If
         Dim pClass As ClassStudent = DataAccess.GetClassByClassId(pStudent.ClassId)
         Dim pTeacher As Teacher = DataAccess.GetTeacherByTeacherId(pStudent.TeacherId)
 

@@ -35,10 +35,14 @@ Public Class FrmReportStudentPortfolio
             ' records by this value.
             If cbxMainClass.SelectedItem = "ม.ปลาย" Then grade = 2
             Dim rpt As rptReportStudentPortfolio = New rptReportStudentPortfolio
-            Dim std As Student = DataAccess.GetStudentByStudentCode(CInt(txtStudentCode.Text))
+            Dim std As Student = DataAccess.GetStudentByStudentCode(DataManager.ConvertToInteger(txtStudentCode.Text, 0))
+            If IsNothing(std) Then
+                MessageBox.Show("ไม่มีข้อมูลที่ค้นหา กรุณาทำการค้นหาใหม่", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
+            End If
             Dim objClass As ClassStudent = DataAccess.GetClassByClassId(std.ClassId)
             Dim teacher As Teacher = DataAccess.GetTeacherByTeacherId(std.TeacherId)
-            Dim dsData As DataSet = DataAccess.GetGoodScoreByStudentCodeAndGrade(CInt(txtStudentCode.Text), grade)
+            Dim dsData As DataSet = DataAccess.GetGoodScoreByStudentCodeAndGrade(DataManager.ConvertToInteger(txtStudentCode.Text, 0), grade)
             If dsData.Tables(0).Rows.Count = 0 Then
                 MessageBox.Show("ไม่มีข้อมูลที่ค้นหา กรุณาทำการค้นหาใหม่", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else

@@ -125,12 +125,16 @@ Public Class FrmSchool
             MessageBox.Show("กรุณาเลือกรายการก่อนทำการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = DialogResult.OK Then
-                ' Only a positive count is treated as a delete. The row is then removed from the
-                ' list rather than reloading the whole list.
+                ' Only a positive count is treated as a delete. The selected row is then removed from
+                ' the list rather than reloading the whole list; with no selection the list is reloaded.
                 If DataAccess.DeleteSchoolBySchoolId(DataManager.ConvertToInteger(m_nCurrentSchoolId)) > 0 Then
 
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    lstSchool.Items.Remove(lstSchool.SelectedItems(0))
+                    If lstSchool.SelectedItems.Count > 0 Then
+                        lstSchool.Items.Remove(lstSchool.SelectedItems(0))
+                    Else
+                        LoadSchoolData()
+                    End If
                     ClearControlsData()
                 Else
                     MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)

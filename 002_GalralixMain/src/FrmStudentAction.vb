@@ -78,6 +78,7 @@ Public Class FrmStudentAction
                 End If
             Next
         End If
+        oDlg.Dispose()
     End Sub
     ''' <summary>
     ''' A row whose Tag, the student id, is already listed is ignored, so picking a student twice
@@ -117,19 +118,18 @@ Public Class FrmStudentAction
         If lstStudent.SelectedItems.Count > 0 Then
             ' Tag holds the student id set when the row was added.
             m_nCurrentStudentId = lstStudent.SelectedItems(0).Tag()
-            m_nCurrentTeacherId = DataManager.ConvertToInteger(lstStudent.SelectedItems(0).SubItems(3).Text, 0)
+            m_nCurrentTeacherId = DataManager.ConvertToInteger(lstStudent.SelectedItems(0).SubItems(10).Text, 0)
         End If
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        ' Only checks that rows exist. If every row is unchecked, nothing is saved but the success
-        ' message still shows and both lists are cleared.
-        If lstStudent.Items.Count <= 0 Then
+        ' Only checked rows count, so with every row unchecked nothing is saved and the lists stay.
+        If lstStudent.CheckedItems.Count <= 0 Then
             MessageBox.Show("กรุณาเลือกรายชื่อนักเรียนก่อน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
 
-        If lstBad.Items.Count <= 0 Then
+        If lstBad.CheckedItems.Count <= 0 Then
             MessageBox.Show("กรุณาเลือกความผิดก่อน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -155,7 +155,8 @@ Public Class FrmStudentAction
                         oMisconductCategoryTransaction.StudentId = CInt(li.Tag)
                         ' The misconduct record is written before the score is changed. If the
                         ' update below returns zero or less, the loop stops, and every record and
-                        ' score already written stays saved. The lists are not cleared.
+                        ' score already written stays saved. The lists are not cleared, but each
+                        ' student whose offences are all saved is unticked, so a new save skips them.
                         DataAccess.AddMisconductCategoryTransaction(oMisconductCategoryTransaction)
 
                         'update total point in scorejunior
@@ -181,6 +182,7 @@ Public Class FrmStudentAction
                         End If
                     End If
                 Next
+                li.Checked = False
             End If
         Next
         ' Lists are cleared only after every pair has saved.
@@ -238,6 +240,7 @@ Public Class FrmStudentAction
                 End If
             Next
         End If
+        oBadName.Dispose()
 
     End Sub
     REM - CLEAR DATA

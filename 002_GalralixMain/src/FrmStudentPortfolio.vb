@@ -119,6 +119,7 @@ Public Class FrmStudentPortfolio
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
     ''' <summary>
@@ -155,20 +156,20 @@ Public Class FrmStudentPortfolio
     Private Sub lstStudent_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If (lstStudent.SelectedItems.Count > 0) Then
             m_nCurrentStudentId = lstStudent.SelectedItems(0).Tag
-            m_nCurrentTeacherId = BLL.DataManager.ConvertToInteger(lstStudent.SelectedItems(0).SubItems(3).Text, 0)
+            m_nCurrentTeacherId = BLL.DataManager.ConvertToInteger(lstStudent.SelectedItems(0).SubItems(10).Text, 0)
         End If
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        ' These checks count all rows, checked or not; with nothing checked the loops save nothing
-        ' and the success message still shows.
-        If (lstStudent.Items.Count <= 0) Then
+        ' These checks count checked rows only, so with nothing checked nothing is saved and no
+        ' success message shows.
+        If (lstStudent.CheckedItems.Count <= 0) Then
             MessageBox.Show("กรุณาเลือกรายชื่อนักเรียนก่อน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
-        If (lstGood.Items.Count <= 0) Then
+        If (lstGood.CheckedItems.Count <= 0) Then
             MessageBox.Show("กรุณาเลือกความผิดก่อน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -215,7 +216,8 @@ Public Class FrmStudentPortfolio
                             oScoreJunior.TotalGoodPoint = oScoreJunior.TotalGoodPoint + lvGood.SubItems(2).Text
 
                             ' A result of zero or less counts as failure and stops the whole save,
-                            ' leaving both lists as they are.
+                            ' leaving both lists as they are; students whose items were all saved
+                            ' are already unticked, so a new save skips them.
                             Dim nJuniorResult As Integer = DataAccess.UpdateScoreJunior(oScoreJunior)
                             If (nJuniorResult <= 0) Then
                                 MessageBox.Show("ไม่สามารถแก้ไขคะแนนได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -240,6 +242,7 @@ Public Class FrmStudentPortfolio
 
                     End If
                 Next
+                lvStu.Checked = False
 
             End If
 
@@ -334,6 +337,7 @@ Public Class FrmStudentPortfolio
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
 #End Region

@@ -161,7 +161,11 @@ Public Class FrmUserSetting
         If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
             If DataAccess.DeleteByUserId(DataManager.ConvertToInteger(m_nCurrentUserId)) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                LstUser.Items.Remove(LstUser.SelectedItems(0))
+                If LstUser.SelectedItems.Count > 0 Then
+                    LstUser.Items.Remove(LstUser.SelectedItems(0))
+                Else
+                    LoadUserData()
+                End If
                 ClearControlsData()
             Else
                 MessageBox.Show("พบข้อผิดพลาดไม่สามารถลบข้อมูลได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -340,9 +340,12 @@ Public Class MdiMain
         ' Clear the shared user globals before the new login sets them again.
         GlobalData.sCurrentUserName = ""
         GlobalData.nCurrentUserId = 0
+        ' Child windows opened before logout are closed, so the next user does not get them.
+        For Each pChild As Form In Me.MdiChildren
+            pChild.Close()
+        Next
         ' Logout re-runs the Load handler directly, so the hide, login and close-on-cancel steps
-        ' are shared with startup. Child windows opened before logout are not closed here and stay
-        ' open under this window.
+        ' are shared with startup.
         MdiMain_Load(sender, e)
     End Sub
 

@@ -18,7 +18,7 @@ CREATE TABLE Parent (ParentId INT IDENTITY(1,1) PRIMARY KEY, IdCard NVARCHAR(13)
     Location NVARCHAR(200), ProvinceId INT, AmphurId INT, DistrictId INT);
 CREATE TABLE Student (StudentId INT IDENTITY(1,1) PRIMARY KEY, IdCard NVARCHAR(13), StudentCode NVARCHAR(20), PrefixId INT,
     FirstName NVARCHAR(100), LastName NVARCHAR(100), Sex NVARCHAR(10), Birthday DATETIME, Address NVARCHAR(500), Zipcode NVARCHAR(5),
-    Phone INT, BloodGroup NVARCHAR(5), MedicalProblem NVARCHAR(500), DoilyPocketMoney NVARCHAR(50), LearningProblem NVARCHAR(500),
+    Phone NVARCHAR(20), BloodGroup NVARCHAR(5), MedicalProblem NVARCHAR(500), DoilyPocketMoney NVARCHAR(50), LearningProblem NVARCHAR(500),
     SchoolId INT, ParentId INT, ProvinceId INT, AmphurId INT, DistrictId INT, Year INT, ClassId INT, Term INT, TeacherId INT, Status INT);
 CREATE TABLE ScoreJunior (ScoreJuniorId INT IDENTITY(1,1) PRIMARY KEY, Grade INT, StudentId INT, TotalBadPoint INT, TotalGoodPoint INT);
 CREATE TABLE ScoreSenior (ScoreSeniorId INT IDENTITY(1,1) PRIMARY KEY, Grade INT, StudentId INT, TotalBadPoint INT, TotalGoodPoint INT);
