@@ -63,7 +63,8 @@ Public Class FrmBadBehaved
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 If DataAccess.DeleteMisconductCategoryByMisconductCategoryId(BLL.DataManager.ConvertToInteger(m_nCurrentMisconductCategoryId)) > 0 Then
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' Removes the selected row from the list directly; with no selection the list is reloaded.
+                    ' Removes the selected row from the list directly; with no selection the list is
+                    ' reloaded.
                     If LstMisconductCategory.SelectedItems.Count > 0 Then
                         LstMisconductCategory.Items.Remove(LstMisconductCategory.SelectedItems(0))
                     Else

@@ -88,8 +88,8 @@ Public Class FrmGoodBevhaved
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 If DataAccess.DeleteGoodBehavedCategoryByGoodBehavedCategoryId(DataManager.ConvertToInteger(m_nGoodBehavedCategoryId)) > 0 Then
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' The selected row is removed locally; with no selection the list is reloaded from the
-                    ' database.
+                    ' The selected row is removed locally; with no selection the list is reloaded
+                    ' from the database.
                     If LstClass.SelectedItems.Count > 0 Then
                         LstClass.Items.Remove(LstClass.SelectedItems(0))
                     Else

@@ -125,8 +125,9 @@ Public Class FrmSchool
             MessageBox.Show("กรุณาเลือกรายการก่อนทำการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = DialogResult.OK Then
-                ' Only a positive count is treated as a delete. The selected row is then removed from
-                ' the list rather than reloading the whole list; with no selection the list is reloaded.
+                ' Only a positive count is treated as a delete. The selected row is then removed
+                ' from the list rather than reloading the whole list; with no selection the list
+                ' is reloaded.
                 If DataAccess.DeleteSchoolBySchoolId(DataManager.ConvertToInteger(m_nCurrentSchoolId)) > 0 Then
 
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)

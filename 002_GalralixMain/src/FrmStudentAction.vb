@@ -156,7 +156,8 @@ Public Class FrmStudentAction
                         ' The misconduct record is written before the score is changed. If the
                         ' update below returns zero or less, the loop stops, and every record and
                         ' score already written stays saved. The lists are not cleared, but each
-                        ' student whose offences are all saved is unticked, so a new save skips them.
+                        ' student whose offences are all saved is unticked, so a new save skips
+                        ' them.
                         DataAccess.AddMisconductCategoryTransaction(oMisconductCategoryTransaction)
 
                         'update total point in scorejunior
