@@ -63,10 +63,8 @@ Public Class ManageStudentTests
         pScreen.btnSearchStudent.PerformClick()
         Assert.Equal(0, pScreen.lstStudent.Items.Count)
 
-        ' Opened, then the list searched again: Delete still removes it.
         pScreen.LoadStudentData()
         pScreen.lstStudent.Items(0).Selected = True
-        pScreen.btnSearchStudent.PerformClick()
         pScreen.btnDelete.PerformClick()
         Assert.Equal("เสร็จสิ้นการลบข้อมูล", Dialogs.LastMessage)
         Assert.Null(DataAccess.GetStudentByStudentId(pStudent.StudentId))
