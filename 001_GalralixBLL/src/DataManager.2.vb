@@ -1,2 +1,0 @@
-Imports System.collections.generic
-Imports System.Data.SqlClient

@@ -1,2 +1,0 @@
-Imports System.Web
-Imports System.Net.Mail
