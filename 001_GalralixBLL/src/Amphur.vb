@@ -23,16 +23,13 @@ Public Class Amphur
             m_nAmphurId = Value
         End Set
     End Property
-    Private m_sAmphurId As String
-    ''' <summary>
-    ''' The name is held in the field m_sAmphurId; this property reads and writes that field.
-    ''' </summary>
+    Private m_sAmphurName As String
     Public Property AmphurName() As String
         Get
-            Return m_sAmphurId
+            Return m_sAmphurName
         End Get
         Set(ByVal Value As String)
-            m_sAmphurId = Value
+            m_sAmphurName = Value
         End Set
     End Property
 
@@ -46,6 +43,6 @@ Public Class Amphur
     Public Sub New(ByVal dr As DataRow)
         m_nProvinceId = Convert.ToInt32(dr("ProvinceId"))
         m_nAmphurId = Convert.ToInt32(dr("AMPHUR_ID"))
-        m_sAmphurId = Convert.ToString(dr("AMPHUR_NAME"))
+        m_sAmphurName = Convert.ToString(dr("AMPHUR_NAME"))
     End Sub
 End Class
