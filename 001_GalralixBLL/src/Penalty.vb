@@ -1,5 +1,5 @@
 ''' <summary>
-''' Penalty that applies to a score band running from PenaltyScoreFrom to PenaltyScore.
+''' Penalty that applies to a score band running from PenaltyScoreFrom to PenaltyScoreTo.
 ''' </summary>
 Public Class Penalty
     Private m_nPenaltyId As Integer
@@ -15,8 +15,7 @@ Public Class Penalty
             .PenaltyId = Convert.ToInt32(dr("PenaltyId"))
             .PenaltyName = Convert.ToString(dr("PenaltyName"))
             .PenaltyScoreFrom = Convert.ToInt32(dr("PenaltyScoreFrom"))
-            ' PenaltyScore is filled from the PenaltyScoreTo column.
-            .PenaltyScore = Convert.ToInt32(dr("PenaltyScoreTo"))
+            .PenaltyScoreTo = Convert.ToInt32(dr("PenaltyScoreTo"))
         End With
     End Sub
 
@@ -47,10 +46,7 @@ Public Class Penalty
         End Set
     End Property
 
-    ''' <summary>
-    ''' This property holds the upper bound of the band, backed by m_nPenaltyScoreTo.
-    ''' </summary>
-    Public Property PenaltyScore() As Integer
+    Public Property PenaltyScoreTo() As Integer
         Get
             Return m_nPenaltyScoreTo
         End Get

@@ -2026,7 +2026,7 @@ Public Class SqlDataAccess
 
         Return CInt(SqlHelper.ExecuteScalar(ConnectionString, CommandType.Text, sSQL, _
                                              New SqlParameter("@PenaltyName", pObj.PenaltyName), _
-                                             New SqlParameter("@PenaltyScore", pObj.PenaltyScore)))
+                                             New SqlParameter("@PenaltyScore", pObj.PenaltyScoreTo)))
     End Function
 
     Public Function UpdatePenalty(ByVal pObj As Penalty) As Integer
@@ -2038,7 +2038,7 @@ Public Class SqlDataAccess
         Return SqlHelper.ExecuteNonQuery(ConnectionString, CommandType.Text, sSQL, _
                                          New SqlParameter("@PenaltyId", pObj.PenaltyId), _
                                          New SqlParameter("@PenaltyName", pObj.PenaltyName), _
-                                         New SqlParameter("@PenaltyScore", pObj.PenaltyScore))
+                                         New SqlParameter("@PenaltyScore", pObj.PenaltyScoreTo))
     End Function
 
 
