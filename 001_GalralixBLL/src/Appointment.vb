@@ -15,7 +15,7 @@ Public Class Appointment
     ''' The time is text of its own and is not merged into AppointmentDate, so the date and time are
     ''' read and set separately.
     ''' </summary>
-    Private m_tAppointmentTime As String
+    Private m_sAppointmentTime As String
     Private m_nAppStatus As Integer
     Private m_nAppType As Integer
     Private m_nYear As Integer
@@ -62,10 +62,10 @@ Public Class Appointment
 
     Public Property AppointmentTime() As String
         Get
-            Return m_tAppointmentTime
+            Return m_sAppointmentTime
         End Get
         Set(ByVal Value As String)
-            m_tAppointmentTime = Value
+            m_sAppointmentTime = Value
         End Set
     End Property
 
@@ -126,7 +126,7 @@ Public Class Appointment
 
         ' A null date gives the default date, Date.MinValue.
         m_tAppointmentDate = DataManager.ConvertToDateTime(dr("AppDate"))
-        m_tAppointmentTime = DataManager.ConvertToString(dr("AppTime"), "")
+        m_sAppointmentTime = DataManager.ConvertToString(dr("AppTime"), "")
         m_nAppStatus = DataManager.ConvertToInteger(dr("AppStatus"), 0)
         m_nAppType = DataManager.ConvertToInteger(dr("AppType"), 0)
         m_nYear = DataManager.ConvertToInteger(dr("Year"), 0)

@@ -9,7 +9,7 @@ Public Class GoodBehavedCategoryTransaction
     Private m_dGoodBehavedCategoryDate As DateTime
     Private m_nGoodBehavedCategoryPoint As Integer
     Private m_sGoodBehavedCategoryYear As String
-    Private m_nGoodBehavedCategoryTerm As String
+    Private m_sGoodBehavedCategoryTerm As String
     Private m_nGoodBehavedCategoryClassId As Integer
     Private m_nGoodBehavedCategoryTeacherId As Integer
     Private m_nGoodBehavedCategoryGrade As Integer
@@ -64,10 +64,10 @@ Public Class GoodBehavedCategoryTransaction
     End Property
     Public Property GoodBehavedCategoryTerm() As String
         Get
-            Return m_nGoodBehavedCategoryTerm
+            Return m_sGoodBehavedCategoryTerm
         End Get
         Set(ByVal value As String)
-            m_nGoodBehavedCategoryTerm = value
+            m_sGoodBehavedCategoryTerm = value
         End Set
     End Property
     Public Property GoodBehavedCategoryClassId() As Integer

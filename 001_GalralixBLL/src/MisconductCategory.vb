@@ -4,7 +4,7 @@
 Public Class MisconductCategory
     Private m_nMisconductCategoryId As Integer
     Private m_sMisconductCategoryName As String
-    Private m_sMisconductCategoryPoint As Integer
+    Private m_nMisconductCategoryPoint As Integer
     Public Property MisconductCategoryId() As Integer
         Get
             Return m_nMisconductCategoryId
@@ -23,10 +23,10 @@ Public Class MisconductCategory
     End Property
     Public Property MisconductCategoryPoint() As Integer
         Get
-            Return m_sMisconductCategoryPoint
+            Return m_nMisconductCategoryPoint
         End Get
         Set(ByVal value As Integer)
-            m_sMisconductCategoryPoint = value
+            m_nMisconductCategoryPoint = value
         End Set
     End Property
     Public Sub New()

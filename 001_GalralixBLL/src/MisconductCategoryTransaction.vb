@@ -8,7 +8,7 @@ Public Class MisconductCategoryTransaction
     Private m_nUserId As Integer
     Private m_dMisconductCategoryDate As DateTime
     Private m_sMisconductCategoryYear As String
-    Private m_nMisconductCategoryTerm As String
+    Private m_sMisconductCategoryTerm As String
     Private m_nMisconductCategoryClassId As Integer
     Private m_nMisconductCategoryTeacherId As Integer
     Private m_nMisconductCategoryPoint As Integer
@@ -56,10 +56,10 @@ Public Class MisconductCategoryTransaction
     End Property
     Public Property MisconductCategoryTerm() As String
         Get
-            Return m_nMisconductCategoryTerm
+            Return m_sMisconductCategoryTerm
         End Get
         Set(ByVal value As String)
-            m_nMisconductCategoryTerm = value
+            m_sMisconductCategoryTerm = value
         End Set
     End Property
     Public Property MisconductCategoryClassId() As Integer
