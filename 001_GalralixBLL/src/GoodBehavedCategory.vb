@@ -39,9 +39,7 @@ Public Class GoodBehavedCategory
         With Me
             .GoodBehavedCategoryId = Convert.ToInt32(dr("GoodBehavedCategoryId"))
             .GoodBehavedCategoryName = Convert.ToString(dr("GoodBehavedCategoryName"))
-            ' Point is read as text and converted to Integer when assigned. A null value gives "",
-            ' so the column must hold a number.
-            .GoodBehavedCategoryPoint = Convert.ToString(dr("GoodBehavedCategoryPoint"))
+            .GoodBehavedCategoryPoint = Convert.ToInt32(dr("GoodBehavedCategoryPoint"))
         End With
     End Sub
 End Class

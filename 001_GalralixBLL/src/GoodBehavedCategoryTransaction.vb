@@ -114,18 +114,14 @@ Public Class GoodBehavedCategoryTransaction
         With Me
             .GoodBehavedCategoryTransactionId = Convert.ToInt32(dr("GoodBehavedCategoryTransactionId"))
             .GoodBehavedCategoryId = Convert.ToInt32(dr("GoodBehavedCategoryId"))
-            ' UserId is read as text and converted to Integer when assigned. A null column gives
-            ' "", which cannot be converted.
-            .UserId = Convert.ToString(dr("UserId"))
+            .UserId = Convert.ToInt32(dr("UserId"))
             .GoodBehavedCategoryDate = Convert.ToDateTime(dr("GoodBehavedCategoryDate"))
             .GoodBehavedCategoryYear = Convert.ToString(dr("GoodBehavedCategoryYear"))
             .GoodBehavedCategoryPoint = Convert.ToInt32(dr("GoodBehavedCategoryPoint"))
             .GoodBehavedCategoryTerm = Convert.ToString(dr("GoodBehavedCategoryTerm"))
-            ' Class, teacher and grade go through text into Integer properties, so each column
-            ' must hold a number. A null column cannot be converted.
-            .GoodBehavedCategoryClassId = Convert.ToString(dr("GoodBehavedCategoryClassId"))
-            .GoodBehavedCategoryTeacherId = Convert.ToString(dr("GoodBehavedCategoryTeacherId"))
-            .GoodBehavedCategoryGrade = Convert.ToString(dr("GoodBehavedCategoryGrade"))
+            .GoodBehavedCategoryClassId = Convert.ToInt32(dr("GoodBehavedCategoryClassId"))
+            .GoodBehavedCategoryTeacherId = Convert.ToInt32(dr("GoodBehavedCategoryTeacherId"))
+            .GoodBehavedCategoryGrade = Convert.ToInt32(dr("GoodBehavedCategoryGrade"))
             .StudentId = Convert.ToInt32(dr("StudentId"))
         End With
     End Sub

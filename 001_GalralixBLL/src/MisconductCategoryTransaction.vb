@@ -111,11 +111,9 @@ Public Class MisconductCategoryTransaction
             .StudentId = Convert.ToInt32(dr("StudentId"))
             .MisconductCategoryYear = Convert.ToString(dr("MisconductCategoryYear"))
             .MisconductCategoryTerm = Convert.ToString(dr("MisconductCategoryTerm"))
-            ' Class, teacher and grade are read as text and converted to Integer when assigned. A
-            ' null column gives "", which cannot be converted, so these columns must hold numbers.
-            .MisconductCategoryClassId = Convert.ToString(dr("MisconductCategoryClassId"))
-            .MisconductCategoryTeacherId = Convert.ToString(dr("MisconductCategoryTeacherId"))
-            .MisconductCategoryGrade = Convert.ToString(dr("MisconductCategoryGrade"))
+            .MisconductCategoryClassId = Convert.ToInt32(dr("MisconductCategoryClassId"))
+            .MisconductCategoryTeacherId = Convert.ToInt32(dr("MisconductCategoryTeacherId"))
+            .MisconductCategoryGrade = Convert.ToInt32(dr("MisconductCategoryGrade"))
         End With
     End Sub
 End Class

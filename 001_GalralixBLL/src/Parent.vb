@@ -165,12 +165,9 @@ Public Class Parent
             .Phone = Convert.ToString(dr("Phone"))
             .Job = Convert.ToString(dr("Job"))
             .Location = Convert.ToString(dr("Location"))
-            ' These three ids are read as text and converted back to Integer when assigned. They
-            ' must therefore hold a numeric value. A null column becomes "" and cannot be
-            ' converted.
-            .ProvinceId = Convert.ToString(dr("ProvinceId"))
-            .AmphurId = Convert.ToString(dr("AmphurId"))
-            .DistrictId = Convert.ToString(dr("DistrictId"))
+            .ProvinceId = Convert.ToInt32(dr("ProvinceId"))
+            .AmphurId = Convert.ToInt32(dr("AmphurId"))
+            .DistrictId = Convert.ToInt32(dr("DistrictId"))
         End With
     End Sub
 End Class

@@ -277,9 +277,9 @@ Public Class Student
         m_sLearningProblem = Convert.ToString(dr("LearningProblem"))
         m_nSchoolId = Convert.ToInt32(dr("SchoolId"))
         m_nParentId = Convert.ToInt32(dr("ParentId"))
-        m_nProvinceId = Convert.ToString(dr("ProvinceId"))
-        m_nAmphurId = Convert.ToString(dr("AmphurId"))
-        m_nDistrictId = Convert.ToString(dr("DistrictId"))
+        m_nProvinceId = Convert.ToInt32(dr("ProvinceId"))
+        m_nAmphurId = Convert.ToInt32(dr("AmphurId"))
+        m_nDistrictId = Convert.ToInt32(dr("DistrictId"))
         m_sAddress = Convert.ToString(dr("Address"))
         ' Year, ClassId, Term, TeacherId and Status all need non-null values, because
         ' Convert.ToInt32 throws InvalidCastException on DBNull.

@@ -113,8 +113,8 @@ Public Class Teacher
         m_sLastName = Convert.ToString(dr("TeacherLastName"))
         m_sAddress = Convert.ToString(dr("TeacherAddress"))
         m_sContactNumber = Convert.ToString(dr("ContactNumber"))
-        m_nProvinceId = Convert.ToString(dr("ProvinceId"))
-        m_nAmphurId = Convert.ToString(dr("AmphurId"))
-        m_nDistrictId = Convert.ToString(dr("DistrictId"))
+        m_nProvinceId = Convert.ToInt32(dr("ProvinceId"))
+        m_nAmphurId = Convert.ToInt32(dr("AmphurId"))
+        m_nDistrictId = Convert.ToInt32(dr("DistrictId"))
     End Sub
 End Class
