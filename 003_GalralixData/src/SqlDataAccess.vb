@@ -215,12 +215,12 @@ Public Class SqlDataAccess
                                                                     New SqlParameter("@UserName", If(sUserName, "")))) > 0
     End Function
 
-    Public Function IsExistUserIdCard(ByVal nIdCard As String) As Boolean
+    Public Function IsExistUserIdCard(ByVal sIdCard As String) As Boolean
         Dim sSQL As String
         sSQL = "SELECT COUNT(IdCard) FROM Users WHERE IdCard=@IdCard"
 
         Return DataManager.ConvertToInteger(SqlHelper.ExecuteScalar(ConnectionString, CommandType.Text, sSQL, _
-                                                                    New SqlParameter("@IdCard", If(nIdCard, "")))) > 0
+                                                                    New SqlParameter("@IdCard", If(sIdCard, "")))) > 0
     End Function
 
     Public Function SearchNameDs(ByVal sFilter As String) As DataSet
@@ -1106,7 +1106,7 @@ Public Class SqlDataAccess
         Return SqlHelper.ExecuteDataset(ConnectionString, CommandType.Text, sSQL)
     End Function
 
-    Public Function GetMisconductCategoryByMisconductCategoryTransactionId(ByVal nMisconductCategoryTransactionId As Integer) As MisconductCategoryTransaction
+    Public Function GetMisconductCategoryTransactionByMisconductCategoryTransactionId(ByVal nMisconductCategoryTransactionId As Integer) As MisconductCategoryTransaction
         Dim sSQL As String
         sSQL = "SELECT * " & _
                "FROM MisconductCategoryTransaction " & _
@@ -1212,7 +1212,7 @@ Public Class SqlDataAccess
     End Function
 
 
-    Public Function GetGoodBehavedCategoryByGoodBehavedCategoryTransactionId(ByVal nGoodBehavedCategoryTransactionId As Integer) As GoodBehavedCategoryTransaction
+    Public Function GetGoodBehavedCategoryTransactionByGoodBehavedCategoryTransactionId(ByVal nGoodBehavedCategoryTransactionId As Integer) As GoodBehavedCategoryTransaction
         Dim sSQL As String
         sSQL = "SELECT * " & _
                "FROM GoodBehavedCategoryTransaction " & _
@@ -2146,10 +2146,10 @@ Public Class SqlDataAccess
     End Function
 
 
-    Public Function GetReportByGraph2(ByVal tFromDate As Integer) As DataSet
-        Dim sFromDate As String = tFromDate & "-01-01 00:00:00"
+    Public Function GetReportByGraph2(ByVal nYear As Integer) As DataSet
+        Dim sFromDate As String = nYear & "-01-01 00:00:00"
         Dim sSQL As String
-        Dim sToDate As String = tFromDate & "-12-31 23:59:59"
+        Dim sToDate As String = nYear & "-12-31 23:59:59"
         sSQL = "SELECT  cat.MisconductCategoryId, " & _
                 " cat.MisconductCategoryName AS BadName, " & _
                 " cat.MisconductCategoryPoint, " & _
