@@ -110,8 +110,6 @@ Public Class PrintUtil
     End Sub
 
     Sub WriteVeryBig(ByVal input As String)
-        Dim br As System.Drawing.Brush
-        br = Brushes.Gray
         ' Very big text is always grey and ignores m_pForeBrush.
         Graphics.DrawString(input, m_pVeryBigFont, Brushes.Gray, New RectangleF(x, y, PAPER_WIDTH, LINE_HEIGHT + 5), m_CurrentFormat)
     End Sub
@@ -154,8 +152,6 @@ Public Class PrintUtil
 
     Sub WriteLineVeryBig(ByVal input As String)
         Dim h As Integer = Graphics.MeasureString(input, m_pVeryBigFont, PAPER_WIDTH).Height
-        Dim br As System.Drawing.Brush
-        br = Brushes.Gray
         If h < LINE_HEIGHT Then
             h = LINE_HEIGHT
         End If
@@ -204,8 +200,6 @@ Public Class PrintUtil
     ''' CurrentY to continue under it.
     ''' </summary>
     Function WriteAtPositionX(ByVal inputX As Integer, ByVal inputWidth As Integer, ByVal input As String) As Integer
-        Dim tmpRect As RectangleF
-
         Dim h As Integer = LINE_HEIGHT
 
         ' The height is measured with inputWidth as passed, before a width of 0 is replaced by
@@ -225,7 +219,6 @@ Public Class PrintUtil
 
     Sub WriteAtPositionXY(ByVal posX As Integer, ByVal posY As Integer, ByVal inputWidth As Integer, ByVal input As String, ByVal wordWrap As Boolean, ByVal intFont As Font)
         Dim tmpSize As SizeF
-        Dim tmpRect As RectangleF
         Dim h As Integer = LINE_HEIGHT
         If wordWrap = True Then
             ' Height is always measured with the normal font, even when intFont is given. Without
@@ -253,7 +246,6 @@ Public Class PrintUtil
 
     Sub WriteAtPositionXYItalic(ByVal posX As Integer, ByVal posY As Integer, ByVal inputWidth As Integer, ByVal input As String, ByVal wordWrap As Boolean)
         Dim tmpSize As SizeF
-        Dim tmpRect As RectangleF
         Dim h As Integer = LINE_HEIGHT
         If wordWrap = True Then
             tmpSize = Graphics.MeasureString(input, m_pNormalFont, inputWidth)
