@@ -84,7 +84,7 @@ Public Class DlgShowStudent
     End Property
 #End Region
 #Region "EventHandlers"
-    Private Sub DlgShowCustomer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub DlgShowStudent_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
 
         txtSearch.Select()
@@ -172,7 +172,7 @@ Public Class DlgShowStudent
         LstItem.Items.Add(newLstItem)
     End Sub
 
-    Private Sub txtCustSearch_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtSearch.KeyUp
+    Private Sub txtSearch_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtSearch.KeyUp
         If e.KeyCode = Keys.Enter Then
             SearchStudentCode()
         End If

@@ -14,7 +14,7 @@ Public Class FrmBadBehaved
 
     Private m_nCurrentMisconductCategoryId As Integer
 
-    Private Sub FrmManageClass_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmBadBehaved_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         LoadData()
     End Sub

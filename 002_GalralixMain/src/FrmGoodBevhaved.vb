@@ -32,17 +32,17 @@ Public Class FrmGoodBevhaved
 
 #Region "Form Event"
 
-    Private Sub FrmManageClass_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmGoodBevhaved_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
 
-        LoadClassData()
+        LoadData()
     End Sub
 
 #End Region
 
 #Region "Function"
 
-    Public Sub LoadClassData()
+    Public Sub LoadData()
         Dim pDs As DataSet = DataAccess.GetGoodBehavedCategoryDs
         Dim pLstItem As ListViewItem
 
@@ -59,9 +59,9 @@ Public Class FrmGoodBevhaved
         Next
     End Sub
 
-    Public Sub ShowDataOnControl(ByVal nClassId As Integer)
+    Public Sub ShowDataOnControl(ByVal nGoodBehavedCategoryId As Integer)
         Dim pGoodBehavedCategory As GoodBehavedCategory
-        pGoodBehavedCategory = DataAccess.GetGoodBehavedCategoryByGoodBehavedCategoryId(nClassId)
+        pGoodBehavedCategory = DataAccess.GetGoodBehavedCategoryByGoodBehavedCategoryId(nGoodBehavedCategoryId)
         If Not IsNothing(pGoodBehavedCategory) Then
             txtCode.Text = String.Format("{0:000000}", pGoodBehavedCategory.GoodBehavedCategoryId)
             txtName.Text = pGoodBehavedCategory.GoodBehavedCategoryName
@@ -93,7 +93,7 @@ Public Class FrmGoodBevhaved
                     If LstClass.SelectedItems.Count > 0 Then
                         LstClass.Items.Remove(LstClass.SelectedItems(0))
                     Else
-                        LoadClassData()
+                        LoadData()
                     End If
                     ClearControlsData()
                     m_nGoodBehavedCategoryId = 0
@@ -119,7 +119,7 @@ Public Class FrmGoodBevhaved
         MessageBox.Show("บันทึกข้อมูลเรียบร้อย", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         ' Reloading shows the new row with the id assigned on insert.
-        LoadClassData()
+        LoadData()
         ClearControlsData()
     End Sub
 
@@ -152,7 +152,7 @@ Public Class FrmGoodBevhaved
 
         MessageBox.Show("แก้ไขข้อมูลเรียบร้อยแล้ว", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        LoadClassData()
+        LoadData()
         ClearControlsData()
     End Sub
 

@@ -633,7 +633,7 @@ Public Class FrmManageStudentHistory
         End If
     End Sub
 
-    Private Sub cbxAmphure_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxAmphur.SelectedIndexChanged
+    Private Sub cbxAmphur_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxAmphur.SelectedIndexChanged
         ' Same rule one level down: a real amphur loads its districts, and the placeholder leaves
         ' only the district placeholder.
         If cbxAmphur.SelectedIndex > 0 Then

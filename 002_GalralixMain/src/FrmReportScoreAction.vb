@@ -117,7 +117,7 @@ Public Class FrmReportScoreAction
     ''' <summary>
     ''' Only digits and backspace reach the box; Handled = True swallows every other typed key.
     ''' </summary>
-    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtStudentCode.KeyPress
+    Private Sub txtStudentCode_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtStudentCode.KeyPress
         If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then 'ถ้าเป็นตัวเลขจะมีค่า 0 - 9 = 48 - 57
             If Asc(e.KeyChar) = 8 Then ' 8 = ปุ่มลบ (ถอยหลัง)
                 e.Handled = False

@@ -96,7 +96,7 @@ Public Class FrmReportStudentPortfolio
 
     End Sub
 
-    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtStudentCode.KeyPress
+    Private Sub txtStudentCode_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtStudentCode.KeyPress
         ' Only allow number to enter 
         If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             ' Backspace (8) is let through so digits can still be deleted.

@@ -280,7 +280,7 @@ Public Class FrmSchool
         End If
     End Sub
 
-    Private Sub cbxAmphure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAmphur.SelectedIndexChanged
+    Private Sub cbxAmphur_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAmphur.SelectedIndexChanged
         If cbxAmphur.SelectedIndex > 0 Then
             nAmphurId = cbxAmphur.SelectedItem(0)
             InitDistrict(nAmphurId)

@@ -40,7 +40,7 @@ Public Class FrmStudentPortfolio
 
 #Region " Form Event "
 
-    Private Sub FrmStudentAction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmStudentPortfolio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
