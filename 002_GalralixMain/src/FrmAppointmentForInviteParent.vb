@@ -66,9 +66,9 @@ Public Class FrmAppointmentForInviteParent
                 ' This reads column index 2, the remaining points written by the search, and falls
                 ' back to 0 when the text is empty.
                 Dim nPoint As Integer = CInt(DataManager.ConvertToString(item.SubItems(2).Text, 0)) 'getpoint 
-                Dim pe As Penalty = DataAccess.FindPenaltyByPoint(nPoint)
-                Dim sPenaltyId As String = pe.PenaltyId
-                Dim sRemark As String = pe.PenaltyName
+                Dim pPenalty As Penalty = DataAccess.FindPenaltyByPoint(nPoint)
+                Dim sPenaltyId As String = pPenalty.PenaltyId
+                Dim sRemark As String = pPenalty.PenaltyName
                 Dim dtAppointmentDate As Date = dptFrom.Value
                 ' Hour and minute combos form a label such as "09 : 30"; an empty pick leaves that
                 ' side blank.
@@ -188,14 +188,14 @@ Public Class FrmAppointmentForInviteParent
 
             Dim nCurrentPoint As Integer = CInt(DataManager.ConvertToString(LstData.SelectedItems(0).SubItems(2).Text, 0))
 
-            Dim st As Student = DataAccess.GetStudentByStudentId(m_nCurrentStudentId)
-            Dim cs As ClassStudent = DataAccess.GetClassByClassId(st.ClassId)
+            Dim pStudent As Student = DataAccess.GetStudentByStudentId(m_nCurrentStudentId)
+            Dim pClass As ClassStudent = DataAccess.GetClassByClassId(pStudent.ClassId)
 
-            Dim p As BLL.Parent = DataAccess.GetParentByParentId(st.ParentId)
-            txtParents.Text = String.Format("{0} {1}", p.FirstName, p.LastName)
+            Dim pParent As BLL.Parent = DataAccess.GetParentByParentId(pStudent.ParentId)
+            txtParents.Text = String.Format("{0} {1}", pParent.FirstName, pParent.LastName)
 
-            Dim t As Teacher = DataAccess.GetTeacherByTeacherId(st.TeacherId)
-            txtTeacher.Text = String.Format("{0} {1}", t.FirstName, t.LastName)
+            Dim pTeacher As Teacher = DataAccess.GetTeacherByTeacherId(pStudent.TeacherId)
+            txtTeacher.Text = String.Format("{0} {1}", pTeacher.FirstName, pTeacher.LastName)
 
             Dim nYear As Integer
             ' If the year does not parse, the teacher and parent fields are already updated but
@@ -209,7 +209,7 @@ Public Class FrmAppointmentForInviteParent
             Dim whrExp As String = String.Format(" WHERE b.MisconductCategoryYear = {0} " & _
                      " AND sc.Grade = {1} " & _
                      " AND st.StudentId = {2} " & _
-                     " GROUP BY c.MisconductCategoryId, c.MisconductCategoryName, c.MisconductCategoryPoint ", nYear, CInt(cs.Grade), CInt(st.StudentId))
+                     " GROUP BY c.MisconductCategoryId, c.MisconductCategoryName, c.MisconductCategoryPoint ", nYear, pClass.Grade, pStudent.StudentId)
 
             Dim ds As DataSet = DataAccess.GetBadJuniorForInviteParentByStudentId(whrExp)
             lstBadName.Items.Clear()
@@ -220,8 +220,8 @@ Public Class FrmAppointmentForInviteParent
                 lstBadName.Items.Add(item)
             Next
 
-            Dim p1 As Penalty = DataAccess.FindPenaltyByPoint(nCurrentPoint)
-            txtPenalyName.Text = p1.PenaltyName
+            Dim pPenalty As Penalty = DataAccess.FindPenaltyByPoint(nCurrentPoint)
+            txtPenalyName.Text = pPenalty.PenaltyName
         End If
 
     End Sub

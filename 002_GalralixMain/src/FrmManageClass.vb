@@ -118,9 +118,9 @@ Public Class FrmManageClass
 
     Public Sub UpdateData()
         ' The class must still exist in the database before it is updated.
-        Dim oUser As BLL.ClassStudent = DataAccess.GetClassByClassId(m_nCurrentClassId)
+        Dim oOldClass As BLL.ClassStudent = DataAccess.GetClassByClassId(m_nCurrentClassId)
 
-        If IsNothing(oUser) Then
+        If IsNothing(oOldClass) Then
             MessageBox.Show("ไม่พบผู้ใช้งานรายนี้ กรุณาลองใหม่อีกครั้ง", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -36,14 +36,14 @@ Public Class FrmManageTeacher
 
 
         Dim dsProvince As DataSet = DataAccess.GetProvince()
-        Dim nRow As DataRow = dsProvince.Tables(0).NewRow
+        Dim drProvince As DataRow = dsProvince.Tables(0).NewRow
         ' Id 0 marks the "choose" row at position 0. The save checks treat SelectedIndex 0 as
         ' nothing chosen. The text goes in column 2, so it shows only if that is the display
         ' column.
-        nRow(0) = 0
-        nRow(2) = "--เลือกจังหวัด--"
+        drProvince(0) = 0
+        drProvince(2) = "--เลือกจังหวัด--"
 
-        dsProvince.Tables(0).Rows.InsertAt(nRow, 0)
+        dsProvince.Tables(0).Rows.InsertAt(drProvince, 0)
         ' Binding selects the placeholder at position 0. Its change handler then resets the amphur
         ' and district lists.
         cbxProvince.DataSource = dsProvince.Tables(0).Copy
@@ -53,11 +53,11 @@ Public Class FrmManageTeacher
     End Sub
     Private Sub InitAmphur(ByVal nProvinceId As Integer)
         Dim dsAmphur As DataSet = DataAccess.GetAmphurByProvinceId(nProvinceId)
-        Dim nRow As DataRow = dsAmphur.Tables(0).NewRow
-        nRow(0) = 0
-        nRow(2) = "--เลือกอำเภอ--"
+        Dim drAmphur As DataRow = dsAmphur.Tables(0).NewRow
+        drAmphur(0) = 0
+        drAmphur(2) = "--เลือกอำเภอ--"
 
-        dsAmphur.Tables(0).Rows.InsertAt(nRow, 0)
+        dsAmphur.Tables(0).Rows.InsertAt(drAmphur, 0)
         cbxAmphur.DataSource = dsAmphur.Tables(0).Copy
         cbxAmphur.DisplayMember = "AMPHUR_NAME"
         cbxAmphur.ValueMember = "AMPHUR_ID"
@@ -65,11 +65,11 @@ Public Class FrmManageTeacher
     End Sub
     Private Sub InitDistrict(ByVal nAmphurId As Integer)
         Dim dsDistrict As DataSet = DataAccess.GetDistrictByAmphurId(nAmphurId)
-        Dim nRow As DataRow = dsDistrict.Tables(0).NewRow
-        nRow(0) = 0
-        nRow(2) = "--เลือกตำบล--"
+        Dim drDistrict As DataRow = dsDistrict.Tables(0).NewRow
+        drDistrict(0) = 0
+        drDistrict(2) = "--เลือกตำบล--"
 
-        dsDistrict.Tables(0).Rows.InsertAt(nRow, 0)
+        dsDistrict.Tables(0).Rows.InsertAt(drDistrict, 0)
         cbxDistrict.DataSource = dsDistrict.Tables(0).Copy
         cbxDistrict.DisplayMember = "DISTRICT_NAME"
         cbxDistrict.ValueMember = "DISTRICT_ID"
@@ -81,14 +81,14 @@ Public Class FrmManageTeacher
 
         lstTeacher.Items.Clear()
 
-        For Each nRow As DataRow In dsTeacher.Tables(0).Rows
+        For Each drTeacher As DataRow In dsTeacher.Tables(0).Rows
             ' The id is shown padded to six digits, e.g. 42 becomes "000042". Tag keeps the raw id
             ' for lookups.
-            Dim nListViewItem As New ListViewItem(String.Format("{0:000000}", nRow("TeacherId")))
-            nListViewItem.SubItems.Add(nRow("TeacherFirstName").ToString())
-            nListViewItem.SubItems.Add(nRow("TeacherLastName").ToString())
-            nListViewItem.Tag = nRow("TeacherId")
-            lstTeacher.Items.Add(nListViewItem)
+            Dim lstTeacherItem As New ListViewItem(String.Format("{0:000000}", drTeacher("TeacherId")))
+            lstTeacherItem.SubItems.Add(drTeacher("TeacherFirstName").ToString())
+            lstTeacherItem.SubItems.Add(drTeacher("TeacherLastName").ToString())
+            lstTeacherItem.Tag = drTeacher("TeacherId")
+            lstTeacher.Items.Add(lstTeacherItem)
 
         Next
     End Sub
@@ -237,11 +237,11 @@ Public Class FrmManageTeacher
     Private Sub InitComboBox()
 
         Dim dsPrefix As DataSet = DataAccess.GetPrefixDs()
-        Dim nRow As DataRow = dsPrefix.Tables(0).NewRow
-        nRow(0) = 0
-        nRow(1) = "--เลือกคำนำหน้าชื่อ--"
+        Dim drPrefix As DataRow = dsPrefix.Tables(0).NewRow
+        drPrefix(0) = 0
+        drPrefix(1) = "--เลือกคำนำหน้าชื่อ--"
 
-        dsPrefix.Tables(0).Rows.InsertAt(nRow, 0)
+        dsPrefix.Tables(0).Rows.InsertAt(drPrefix, 0)
         cbxPrefix.DataSource = dsPrefix.Tables(0).Copy
         cbxPrefix.DisplayMember = "PrefixName"
         cbxPrefix.ValueMember = "PrefixId"

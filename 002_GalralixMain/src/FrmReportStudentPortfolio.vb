@@ -61,8 +61,8 @@ Public Class FrmReportStudentPortfolio
                 ds.Tables.Add(dt)
 
                 Dim total As Integer = 0
-                For Each i As DataRow In dsData.Tables(0).Rows()
-                    total = total + DataManager.ConvertToInteger(i.Item("GoodPoint").ToString(), 0)
+                For Each row As DataRow In dsData.Tables(0).Rows()
+                    total = total + DataManager.ConvertToInteger(row.Item("GoodPoint").ToString(), 0)
                     ' The displayed total is the running sum capped at 100, while total itself
                     ' keeps growing. For example, points 40, 50, 30 show as 40, 90, 100.
                     Dim score As Integer = 100
@@ -70,9 +70,9 @@ Public Class FrmReportStudentPortfolio
                         score = total
                     End If
 
-                    dt.Rows.Add(i.Item("GoodDate").ToString(), i.Item("StudentCode").ToString(),
-                                i.Item("FirstName").ToString(), i.Item("LastName").ToString(), i.Item("GoodName").ToString(),
-                                i.Item("GoodPoint").ToString(), score)
+                    dt.Rows.Add(row.Item("GoodDate").ToString(), row.Item("StudentCode").ToString(),
+                                row.Item("FirstName").ToString(), row.Item("LastName").ToString(), row.Item("GoodName").ToString(),
+                                row.Item("GoodPoint").ToString(), score)
                 Next
                 If ds.Tables(0).Rows.Count > 0 Then
                     rpt.SetDataSource(ds.Tables(0))

@@ -109,16 +109,16 @@ Public Class FrmScoreStudentPorfolio
                     ' Values must follow the column order declared above.
                     dttbl.Rows.Add(dr.Item("StudentId").ToString(), dr.Item("FirstName").ToString() + " " + dr.Item("LastName").ToString, dr.Item("StudentCode").ToString(), dr.Item("TotalGoodPoint").ToString, awardName)
                 Next
-                Dim customersByRegionReport As rptGoodByClass = New rptGoodByClass()
+                Dim rptGood As rptGoodByClass = New rptGoodByClass()
 
-                customersByRegionReport.SetDataSource(rptSet.Tables(0))
+                rptGood.SetDataSource(rptSet.Tables(0))
 
                 Dim txtYear As CrystalDecisions.CrystalReports.Engine.TextObject
-                txtYear = customersByRegionReport.Section1.ReportObjects("txtYear")
+                txtYear = rptGood.Section1.ReportObjects("txtYear")
                 txtYear.Text = "ปีการศึกษา " & Me.cbxYear.Text
 
                 Dim txtGrade As CrystalDecisions.CrystalReports.Engine.TextObject
-                txtGrade = customersByRegionReport.Section1.ReportObjects("txtGrade")
+                txtGrade = rptGood.Section1.ReportObjects("txtGrade")
                 txtGrade.Text = "ช่วงชั้น " & Me.cbxGrade.Text
 
                 ' The class caption is set only when a real class is chosen; otherwise it keeps
@@ -126,12 +126,12 @@ Public Class FrmScoreStudentPorfolio
                 If cbxClass.SelectedIndex > 0 Then
 
                     Dim txtclass As CrystalDecisions.CrystalReports.Engine.TextObject
-                    txtclass = customersByRegionReport.Section1.ReportObjects("txtClassName")
+                    txtclass = rptGood.Section1.ReportObjects("txtClassName")
                     txtclass.Text = "ชั้นเรียน " & Me.cbxClass.Text
                 End If
 
                 'set the data source for the report
-                reportViewer.ReportSource = customersByRegionReport
+                reportViewer.ReportSource = rptGood
 
             Else
                 ' The viewer keeps whatever report it showed before.
@@ -157,27 +157,27 @@ Public Class FrmScoreStudentPorfolio
                     End If
                     dttbl.Rows.Add(dr.Item("StudentId").ToString(), dr.Item("FirstName").ToString() + " " + dr.Item("LastName").ToString, dr.Item("StudentCode").ToString(), dr.Item("TotalGoodPoint").ToString, awardName)
                 Next
-                Dim customersByRegionReport As rptGoodByClass = New rptGoodByClass()
+                Dim rptGood As rptGoodByClass = New rptGoodByClass()
 
-                customersByRegionReport.SetDataSource(rptSet.Tables(0))
+                rptGood.SetDataSource(rptSet.Tables(0))
 
                 Dim txtYear As CrystalDecisions.CrystalReports.Engine.TextObject
-                txtYear = customersByRegionReport.Section1.ReportObjects("txtYear")
+                txtYear = rptGood.Section1.ReportObjects("txtYear")
                 txtYear.Text = "ปีการศึกษา " & Me.cbxYear.Text
 
                 Dim txtGrade As CrystalDecisions.CrystalReports.Engine.TextObject
-                txtGrade = customersByRegionReport.Section1.ReportObjects("txtGrade")
+                txtGrade = rptGood.Section1.ReportObjects("txtGrade")
                 txtGrade.Text = "ช่วงชั้น " & Me.cbxGrade.Text
 
                 If cbxClass.SelectedIndex > 0 Then
 
                     Dim txtclass As CrystalDecisions.CrystalReports.Engine.TextObject
-                    txtclass = customersByRegionReport.Section1.ReportObjects("txtClassName")
+                    txtclass = rptGood.Section1.ReportObjects("txtClassName")
                     txtclass.Text = "ชั้นเรียน " & Me.cbxClass.Text
                 End If
 
                 'set the data source for the report
-                reportViewer.ReportSource = customersByRegionReport
+                reportViewer.ReportSource = rptGood
 
             Else
                 MessageBox.Show("ไม่มีข้อมูล กรุณาลองใหม่อีกครั้ง", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -40,20 +40,20 @@ Public Class FrmStudentAction
         Dim oScoreJunior As ScoreJunior
         Dim oScoreSenior As ScoreSenior
         If oDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            For Each oPmtScore As ListViewItem In oDlg.LstItem.Items
-                If oPmtScore.Checked Then
-                    nStudentId = oPmtScore.Tag()
-                    nGrade = oPmtScore.SubItems(9).Text()
+            For Each oStudentItem As ListViewItem In oDlg.LstItem.Items
+                If oStudentItem.Checked Then
+                    nStudentId = oStudentItem.Tag()
+                    nGrade = oStudentItem.SubItems(9).Text()
                     ' The order of these Add calls fixes the column indexes the save reads back: 3
                     ' year, 5 term, 9 class id, 10 teacher id, 11 grade. Index 0 is the checkbox
                     ' column.
                     oItem = New ListViewItem
                     oItem.Checked = True
-                    oItem.SubItems.Add(oPmtScore.SubItems(1).Text)
-                    oItem.SubItems.Add(oPmtScore.SubItems(2).Text)
-                    oItem.SubItems.Add(oPmtScore.SubItems(3).Text)
-                    oItem.SubItems.Add(oPmtScore.SubItems(4).Text)
-                    oItem.SubItems.Add(oPmtScore.SubItems(5).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(1).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(2).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(3).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(4).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(5).Text)
                     ' Grade 1 means the junior band; any other value is treated as senior, both
                     ' for the label and for which score table is read.
                     If nGrade = 1 Then
@@ -70,8 +70,8 @@ Public Class FrmStudentAction
                         oItem.SubItems.Add(oScoreSenior.TotalBadPoint())
                         oItem.SubItems.Add(oScoreSenior.TotalGoodPoint())
                     End If
-                    oItem.SubItems.Add(oPmtScore.SubItems(7).Text)
-                    oItem.SubItems.Add(oPmtScore.SubItems(8).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(7).Text)
+                    oItem.SubItems.Add(oStudentItem.SubItems(8).Text)
                     oItem.SubItems.Add(nGrade)
                     oItem.Tag = nStudentId
                     AddListItem(oItem)
@@ -138,12 +138,12 @@ Public Class FrmStudentAction
         ' per pair; 2 students and 3 offences give 6 records and 6 score updates.
         For Each li As ListViewItem In lstStudent.Items
             If li.Checked Then
-                For Each li_soutstudent As ListViewItem In lstBad.Items
-                    If li_soutstudent.Checked Then
+                For Each li_bad As ListViewItem In lstBad.Items
+                    If li_bad.Checked Then
                         'add table misconduct
                         Dim oMisconductCategoryTransaction As MisconductCategoryTransaction = New MisconductCategoryTransaction()
                         oMisconductCategoryTransaction.MisconductCategoryDate = dtpSaveAt.Value()
-                        oMisconductCategoryTransaction.MisconductCategoryId = DataManager.ConvertToInteger(li_soutstudent.Tag, 0)
+                        oMisconductCategoryTransaction.MisconductCategoryId = DataManager.ConvertToInteger(li_bad.Tag, 0)
                         oMisconductCategoryTransaction.UserId = GlobalData.nCurrentUserId()
                         oMisconductCategoryTransaction.StudentId = li.Tag
                         oMisconductCategoryTransaction.MisconductCategoryYear = li.SubItems(3).Text
@@ -166,7 +166,7 @@ Public Class FrmStudentAction
                             ' The score is read again for each pair, so several offences add up:
                             ' 100 minus 5 minus 10 leaves 85. The points column text is converted
                             ' to a number for the subtraction.
-                            oScoreJunior.TotalBadPoint = (oScoreJunior.TotalBadPoint() - li_soutstudent.SubItems(2).Text)
+                            oScoreJunior.TotalBadPoint = (oScoreJunior.TotalBadPoint() - li_bad.SubItems(2).Text)
                             Dim nCode As Integer = DataAccess.UpdateScoreJunior(oScoreJunior)
                             If nCode <= 0 Then
                                 MessageBox.Show("ไม่สามารถแก้ไขคะแนนได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -174,7 +174,7 @@ Public Class FrmStudentAction
                             End If
                         Else 'senior
                             Dim oScoreSenior As ScoreSenior = DataAccess.GetScoreSeniorByIdAndGrade(li.Tag(), 2)
-                            oScoreSenior.TotalBadPoint = (oScoreSenior.TotalBadPoint() - li_soutstudent.SubItems(2).Text)
+                            oScoreSenior.TotalBadPoint = (oScoreSenior.TotalBadPoint() - li_bad.SubItems(2).Text)
                             Dim nCode As Integer = DataAccess.UpdateScoreSenior(oScoreSenior)
                             If nCode <= 0 Then
                                 MessageBox.Show("ไม่สามารถแก้ไขคะแนนได้", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -213,11 +213,11 @@ Public Class FrmStudentAction
     End Sub
 
     Private Sub btnDeleteBadName_Click(sender As Object, e As EventArgs) Handles btnDeleteBadName.Click
-        For Each li_student As ListViewItem In lstBad.Items
-            If li_student.Checked Then
-                li_student.Remove()
+        For Each li_bad As ListViewItem In lstBad.Items
+            If li_bad.Checked Then
+                li_bad.Remove()
             End If
-            li_student.Checked = True
+            li_bad.Checked = True
         Next
     End Sub
 
@@ -228,14 +228,14 @@ Public Class FrmStudentAction
         Dim nId As Integer
         Dim oItem As ListViewItem
         If oBadName.ShowDialog(Me) = DialogResult.OK Then
-            For Each oPmtBad As ListViewItem In oBadName.lstBadName.Items
-                If oPmtBad.Checked Then
+            For Each oBadItem As ListViewItem In oBadName.lstBadName.Items
+                If oBadItem.Checked Then
                     ' Tag carries the offence id that the save stores as MisconductCategoryId.
-                    nId = oPmtBad.Tag()
+                    nId = oBadItem.Tag()
                     oItem = New ListViewItem()
                     oItem.Checked = True
-                    oItem.SubItems.Add(oPmtBad.SubItems(1).Text)
-                    oItem.SubItems.Add(oPmtBad.SubItems(2).Text)
+                    oItem.SubItems.Add(oBadItem.SubItems(1).Text)
+                    oItem.SubItems.Add(oBadItem.SubItems(2).Text)
                     oItem.Tag = nId
                     AddBadListItem(oItem)
                 End If

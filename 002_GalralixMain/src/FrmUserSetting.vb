@@ -31,15 +31,15 @@ Public Class FrmUserSetting
 
         LstUser.Items.Clear()
 
-        For Each rowA As DataRow In dsData.Tables(0).Rows
-            Dim itemA As New ListViewItem(String.Format("{0:000000}", rowA.Item("UserId")))
-            itemA.SubItems.Add(rowA.Item("PrefixName").ToString)
-            itemA.SubItems.Add(rowA.Item("FirstName").ToString)
-            itemA.SubItems.Add(rowA.Item("LastName").ToString)
-            itemA.SubItems.Add(rowA.Item("UserName").ToString)
+        For Each row As DataRow In dsData.Tables(0).Rows
+            Dim item As New ListViewItem(String.Format("{0:000000}", row.Item("UserId")))
+            item.SubItems.Add(row.Item("PrefixName").ToString)
+            item.SubItems.Add(row.Item("FirstName").ToString)
+            item.SubItems.Add(row.Item("LastName").ToString)
+            item.SubItems.Add(row.Item("UserName").ToString)
 
-            itemA.Tag = rowA.Item("UserId")
-            LstUser.Items.Add(itemA)
+            item.Tag = row.Item("UserId")
+            LstUser.Items.Add(item)
         Next
 
     End Sub

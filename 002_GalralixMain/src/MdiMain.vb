@@ -11,7 +11,7 @@ Public Class MdiMain
     Dim m_pUserSetting As FrmUserSetting
     Dim m_pPrefixSetting As FrmPrefix
 
-    Dim m_pReportStudentHistroy As FrmReportStudentHistory
+    Dim m_pReportStudentHistory As FrmReportStudentHistory
     Dim m_pReportScoreAction As FrmReportScoreAction
     Dim m_pReportPortfolio As FrmReportStudentPortfolio
     Dim m_pReportStatUnhappyGraph As FrmReportStatUnhappyGraph
@@ -21,7 +21,7 @@ Public Class MdiMain
 
     Dim m_pStudentAction As FrmStudentAction
     Dim m_pScoreAction As FrmScoreAction
-    Dim m_pStudentPortolio As FrmStudentPortfolio
+    Dim m_pStudentPortfolio As FrmStudentPortfolio
     Dim m_pScoreStudentPortfolio As FrmScoreStudentPorfolio
     ''' <summary>
     ''' This field and m_pReportStatUnhappyGraph have the same form type but are separate instances.
@@ -140,11 +140,11 @@ Public Class MdiMain
     End Property
     Public ReadOnly Property ReportStudentHistory() As FrmReportStudentHistory
         Get
-            If IsNothing(m_pReportStudentHistroy) OrElse m_pReportStudentHistroy.IsDisposed Then
-                m_pReportStudentHistroy = New FrmReportStudentHistory
-                m_pReportStudentHistroy.MdiParent = Me
+            If IsNothing(m_pReportStudentHistory) OrElse m_pReportStudentHistory.IsDisposed Then
+                m_pReportStudentHistory = New FrmReportStudentHistory
+                m_pReportStudentHistory.MdiParent = Me
             End If
-            Return m_pReportStudentHistroy
+            Return m_pReportStudentHistory
         End Get
     End Property
 
@@ -230,11 +230,11 @@ Public Class MdiMain
 
     Public ReadOnly Property MenuStudentPortfolio() As FrmStudentPortfolio
         Get
-            If IsNothing(m_pStudentPortolio) OrElse m_pStudentPortolio.IsDisposed Then
-                m_pStudentPortolio = New FrmStudentPortfolio
-                m_pStudentPortolio.MdiParent = Me
+            If IsNothing(m_pStudentPortfolio) OrElse m_pStudentPortfolio.IsDisposed Then
+                m_pStudentPortfolio = New FrmStudentPortfolio
+                m_pStudentPortfolio.MdiParent = Me
             End If
-            Return m_pStudentPortolio
+            Return m_pStudentPortfolio
         End Get
     End Property
 
@@ -350,10 +350,10 @@ Public Class MdiMain
     End Sub
 
     ''' <summary>
-    ''' Every menu item that ActiveToolStript can check must be cleared here. Otherwise its check
+    ''' Every menu item that ActiveToolStrip can check must be cleared here. Otherwise its check
     ''' would remain after another screen is chosen.
     ''' </summary>
-    Private Sub ResetToolStript()
+    Private Sub ResetToolStrip()
         ToolStripMenuItemReportStudentHistory.Checked = False
         ToolStripMenuItemReportScoreStudent.Checked = False
         ToolStripMenuItemReportScoreHistoryStudent.Checked = False
@@ -379,11 +379,11 @@ Public Class MdiMain
     ''' item names exactly. Any name not listed here, including "ToolStripMenuItemBadSetting", falls
     ''' through to checking ToolStripMenuItemBadSetting.
     ''' </summary>
-    Private Sub ActiveToolStript(ByVal name As String)
+    Private Sub ActiveToolStrip(ByVal name As String)
         ' Toolbar checks are cleared too, because opening a screen from the menu replaces a screen
         ' chosen from the toolbar as the current one.
         Me.ResetActiveMenu()
-        Me.ResetToolStript()
+        Me.ResetToolStrip()
         If name = "ToolStripMenuItemReportStudentHistory" Then
             ToolStripMenuItemReportStudentHistory.Checked = True
         ElseIf name = "ToolStripMenuItemReportScoreStudent" Then
@@ -424,84 +424,84 @@ Public Class MdiMain
         ' above the other MDI children.
         Me.ReportStudentHistory.Show()
         Me.ReportStudentHistory.BringToFront()
-        ' The string must equal a name tested in ActiveToolStript, or the Bad setting item is
+        ' The string must equal a name tested in ActiveToolStrip, or the Bad setting item is
         ' checked instead.
-        Me.ActiveToolStript("ToolStripMenuItemReportStudentHistory")
+        Me.ActiveToolStrip("ToolStripMenuItemReportStudentHistory")
     End Sub
 
     Private Sub ToolStripMenuItemReportScoreStudent_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemReportScoreStudent.Click
         Me.ReportScoreAction.Show()
         Me.ReportScoreAction.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemReportScoreStudent")
+        Me.ActiveToolStrip("ToolStripMenuItemReportScoreStudent")
     End Sub
 
     Private Sub ToolStripMenuItemReportScoreHistoryStudent_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemReportScoreHistoryStudent.Click
         Me.ReportStudentPortfolio.Show()
         Me.ReportStudentPortfolio.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemReportScoreHistoryStudent")
+        Me.ActiveToolStrip("ToolStripMenuItemReportScoreHistoryStudent")
     End Sub
 
     Private Sub ToolStripMenuItemAppointmentForParents_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemAppointmentForParents.Click
         Me.AppointmentForInviteParents.Show()
         Me.AppointmentForInviteParents.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemAppointmentForParents")
+        Me.ActiveToolStrip("ToolStripMenuItemAppointmentForParents")
     End Sub
 
     Private Sub ToolStripMenuItemManageAppointmentParents_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemManageAppointmentParents.Click
         Me.ManageAppointmentForInviteParents.Show()
         Me.ManageAppointmentForInviteParents.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemManageAppointmentParents")
+        Me.ActiveToolStrip("ToolStripMenuItemManageAppointmentParents")
     End Sub
 
     Private Sub ToolStripMenuItemReportInviteParents_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemReportInviteParents.Click
 
         Me.ReportInviteParents.Show()
         Me.ReportInviteParents.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemReportInviteParents")
+        Me.ActiveToolStrip("ToolStripMenuItemReportInviteParents")
     End Sub
 
     Private Sub ToolStripMenuItemReportStat_Click(sender As Object, e As EventArgs)
         Me.ReportStatUnhappyGraph.Show()
         Me.ReportStatUnhappyGraph.BringToFront()
-        ' This name is not tested in ActiveToolStript, so the Bad setting item ends up checked.
-        Me.ActiveToolStript("ToolStripMenuItemReportStat")
+        ' This name is not tested in ActiveToolStrip, so the Bad setting item ends up checked.
+        Me.ActiveToolStrip("ToolStripMenuItemReportStat")
     End Sub
 
 
     Private Sub ToolStripMenuItemStudentHistory_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemStudentHistory.Click
         Me.SettingStudentHistory.Show()
         Me.SettingStudentHistory.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemStudentHistory")
+        Me.ActiveToolStrip("ToolStripMenuItemStudentHistory")
     End Sub
 
     Private Sub ToolStripMenuItemStudentParent_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemStudentParent.Click
         Me.SettingFamily.Show()
         Me.SettingFamily.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemStudentParent")
+        Me.ActiveToolStrip("ToolStripMenuItemStudentParent")
     End Sub
 
     Private Sub ToolStripMenuItemAj_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemAj.Click
         Me.SettingTeacher.Show()
         Me.SettingTeacher.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemAj")
+        Me.ActiveToolStrip("ToolStripMenuItemAj")
     End Sub
 
     Private Sub ToolStripMenuItemClass_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemClass.Click
         Me.SettingClass.Show()
         Me.SettingClass.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemClass")
+        Me.ActiveToolStrip("ToolStripMenuItemClass")
     End Sub
 
     Private Sub ToolStripMenuItemMoveStudentSetting_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemMoveStudentSetting.Click
         Me.SettingMoveStudent.Show()
         Me.SettingMoveStudent.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemMoveStudentSetting")
+        Me.ActiveToolStrip("ToolStripMenuItemMoveStudentSetting")
     End Sub
 
     Private Sub ToolStripMenuItemUserSetting_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemUserSetting.Click
         Me.UserSetting.Show()
         Me.UserSetting.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemUserSetting")
+        Me.ActiveToolStrip("ToolStripMenuItemUserSetting")
     End Sub
 
     Private Sub TsbStudentAction_Click(sender As Object, e As EventArgs) Handles TsbStudentAction.Click
@@ -540,35 +540,35 @@ Public Class MdiMain
     Private Sub ToolStripMenuItemPrefixSetting_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemPrefixSetting.Click
         Me.PrefixSetting.Show()
         Me.PrefixSetting.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemPrefixSetting")
+        Me.ActiveToolStrip("ToolStripMenuItemPrefixSetting")
     End Sub
 
     Private Sub ToolStripMenuItemSchool_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemSchool.Click
         Me.MenuSchool.Show()
         Me.MenuSchool.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemSchool")
+        Me.ActiveToolStrip("ToolStripMenuItemSchool")
     End Sub
 
     Private Sub ToolStripMenuItemGoodSetting_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemGoodSetting.Click
         Me.MenuGood.Show()
         Me.MenuGood.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemGoodSetting")
+        Me.ActiveToolStrip("ToolStripMenuItemGoodSetting")
     End Sub
 
     Private Sub ToolStripMenuItemBadSetting_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemBadSetting.Click
         Me.MenuBad.Show()
         Me.MenuBad.BringToFront()
-        Me.ActiveToolStript("ToolStripMenuItemBadSetting")
+        Me.ActiveToolStrip("ToolStripMenuItemBadSetting")
     End Sub
 
 
     ''' <summary>
-    ''' Toolbar counterpart of ActiveToolStript. Both strips are cleared, then only the named button
+    ''' Toolbar counterpart of ActiveToolStrip. Both strips are cleared, then only the named button
     ''' is checked. Any name other than the first four checks TsbStudentStat.
     ''' </summary>
     Private Sub ActiveMenu(ByVal name As String)
         Me.ResetActiveMenu()
-        Me.ResetToolStript()
+        Me.ResetToolStrip()
         If name = "TsbStudentAction" Then
             TsbStudentAction.Checked = True
         ElseIf name = "TsbStudentScore" Then
