@@ -97,12 +97,12 @@ Public Class ManageDataTests
         pScreen.txtClassName.Text = "ม.1/1"
         pScreen.btnSave.PerformClick()
         pScreen.txtClassName.Text = "ม.4/1"
-        pScreen.rdbHightSchool.Checked = True
+        pScreen.rdbHighSchool.Checked = True
         pScreen.btnSave.PerformClick()
         Assert.Equal({1, 2}, {DataAccess.GetClassByClassId(1).Grade, DataAccess.GetClassByClassId(2).Grade})
 
         Pick(pScreen.LstClass, 1)
-        Assert.True(pScreen.rdbHightSchool.Checked)
+        Assert.True(pScreen.rdbHighSchool.Checked)
         pScreen.txtClassName.Text = "ม.4/2"
         pScreen.btnSave.PerformClick()
         Assert.Equal("ม.4/2", DataAccess.GetClassByClassId(2).ClassName)
@@ -240,12 +240,12 @@ Public Class ManageDataTests
         Assert.Equal("กรุณากรอกข้อมูลให้ครบก่อนทำการบันทึก", Dialogs.LastMessage)
         pScreen.txtPoint.Text = "5"
         pScreen.btnSave.PerformClick()
-        Pick(pScreen.LstClass, 0)
+        Pick(pScreen.LstGoodBehavedCategory, 0)
         pScreen.txtPoint.Text = "10"
         pScreen.btnSave.PerformClick()
         Assert.Equal(10, DataAccess.GetGoodBehavedCategoryByGoodBehavedCategoryId(1).GoodBehavedCategoryPoint)
 
-        Pick(pScreen.LstClass, 0)
+        Pick(pScreen.LstGoodBehavedCategory, 0)
         pScreen.btnClear.PerformClick()
         pScreen.txtName.Text = "เก็บของได้ส่งคืน"
         pScreen.txtPoint.Text = "20"
@@ -253,10 +253,10 @@ Public Class ManageDataTests
         Assert.Equal("ช่วยงานโรงเรียน", DataAccess.GetGoodBehavedCategoryByGoodBehavedCategoryId(1).GoodBehavedCategoryName)
         Assert.Equal(2, DataAccess.GetGoodBehavedCategoryDs().Tables(0).Rows.Count)
 
-        PickThenDeselect(pScreen.LstClass, 0)
+        PickThenDeselect(pScreen.LstGoodBehavedCategory, 0)
         pScreen.btnDelete.PerformClick()
         Assert.Equal(1, DataAccess.GetGoodBehavedCategoryDs().Tables(0).Rows.Count)
-        Assert.Equal(1, pScreen.LstClass.Items.Count)
+        Assert.Equal(1, pScreen.LstGoodBehavedCategory.Items.Count)
     End Sub
 
     <Fact>

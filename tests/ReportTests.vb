@@ -103,10 +103,10 @@ Public Class ReportTests
         Assert.Equal({"6001", "40", "60", "ยังไม่เคยมา"}, {pItem.Text, pItem.SubItems(2).Text, pItem.SubItems(3).Text, pItem.SubItems(4).Text})
         pItem.Selected = True
         Assert.Equal({"สมศักดิ์ รักเรียน", "สมชาย ใจดี", "เชิญผู้ปกครองมาพบ", "หนีเรียน"},
-                     {pBook.txtParents.Text, pBook.txtTeacher.Text, pBook.txtPenalyName.Text, pBook.lstBadName.Items(0).Text})
+                     {pBook.txtParents.Text, pBook.txtTeacher.Text, pBook.txtPenaltyName.Text, pBook.lstBadName.Items(0).Text})
         pBook.btnClear.PerformClick()
         Assert.Equal({0, 0}, {pBook.LstData.Items.Count, pBook.lstBadName.Items.Count})
-        Assert.Equal("", pBook.txtParents.Text & pBook.txtTeacher.Text & pBook.txtPenalyName.Text)
+        Assert.Equal("", pBook.txtParents.Text & pBook.txtTeacher.Text & pBook.txtPenaltyName.Text)
 
         ' Book both levels for 1 July at 09 : 30.
         pBook.dptFrom.Value = New Date(2026, 7, 1)
@@ -139,10 +139,10 @@ Public Class ReportTests
         pManage.dptFrom.Value = New Date(2026, 6, 30)
         pManage.dptTo.Value = New Date(2026, 7, 2)
         pManage.btnSearch.PerformClick()
-        Assert.Equal({"นักเรียน6002 สกุล6002"}, pManage.LstPatient.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"นักเรียน6002 สกุล6002"}, pManage.LstAppointment.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         pManage.btnUpdate.PerformClick()
         pManage.btnSearch.PerformClick()
-        Assert.Empty(pManage.LstPatient.Items)
+        Assert.Empty(pManage.LstAppointment.Items)
 
         ' Its parents came before, so a new search lists the student unticked.
         pBook.btnSearch.PerformClick()

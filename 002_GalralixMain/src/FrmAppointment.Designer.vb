@@ -26,7 +26,7 @@ Partial Class FrmAppointment
         Me.dptTo = New System.Windows.Forms.DateTimePicker()
         Me.dptFrom = New System.Windows.Forms.DateTimePicker()
         Me.groupWrapStatus = New System.Windows.Forms.GroupBox()
-        Me.LstPatient = New System.Windows.Forms.ListView()
+        Me.LstAppointment = New System.Windows.Forms.ListView()
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.chkApp = New System.Windows.Forms.RadioButton()
@@ -79,7 +79,7 @@ Partial Class FrmAppointment
         'groupWrapStatus
         '
         Me.groupWrapStatus.Controls.Add(Me.chkApp2)
-        Me.groupWrapStatus.Controls.Add(Me.LstPatient)
+        Me.groupWrapStatus.Controls.Add(Me.LstAppointment)
         Me.groupWrapStatus.Controls.Add(Me.chkApp)
         Me.groupWrapStatus.Location = New System.Drawing.Point(31, 128)
         Me.groupWrapStatus.Name = "groupWrapStatus"
@@ -87,19 +87,19 @@ Partial Class FrmAppointment
         Me.groupWrapStatus.TabIndex = 245
         Me.groupWrapStatus.TabStop = False
         '
-        'LstPatient
+        'LstAppointment
         '
-        Me.LstPatient.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.LstPatient.CheckBoxes = True
-        Me.LstPatient.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader2, Me.ColumnHeader1})
-        Me.LstPatient.FullRowSelect = True
-        Me.LstPatient.GridLines = True
-        Me.LstPatient.Location = New System.Drawing.Point(15, 45)
-        Me.LstPatient.Name = "LstPatient"
-        Me.LstPatient.Size = New System.Drawing.Size(412, 229)
-        Me.LstPatient.TabIndex = 251
-        Me.LstPatient.UseCompatibleStateImageBehavior = False
-        Me.LstPatient.View = System.Windows.Forms.View.Details
+        Me.LstAppointment.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LstAppointment.CheckBoxes = True
+        Me.LstAppointment.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader2, Me.ColumnHeader1})
+        Me.LstAppointment.FullRowSelect = True
+        Me.LstAppointment.GridLines = True
+        Me.LstAppointment.Location = New System.Drawing.Point(15, 45)
+        Me.LstAppointment.Name = "LstAppointment"
+        Me.LstAppointment.Size = New System.Drawing.Size(412, 229)
+        Me.LstAppointment.TabIndex = 251
+        Me.LstAppointment.UseCompatibleStateImageBehavior = False
+        Me.LstAppointment.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader2
         '
@@ -247,7 +247,7 @@ Partial Class FrmAppointment
     Friend WithEvents btnUpdate As Telerik.WinControls.UI.RadButton
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents LstPatient As System.Windows.Forms.ListView
+    Friend WithEvents LstAppointment As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton

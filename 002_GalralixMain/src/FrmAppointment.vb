@@ -41,7 +41,7 @@ Public Class FrmAppointment
             If cbxGrade.Text = "ม.ปลาย" Then grade = 2
             pResult = DataAccess.SearchAppointment(fromDate, toDate, nYear, grade)
             If (pResult.Tables(0).Rows.Count > 0) Then
-                LstPatient.Items.Clear()
+                LstAppointment.Items.Clear()
                 For Each row As DataRow In pResult.Tables(0).Rows
                     Dim nParentId As Integer = DataManager.ConvertToInteger(row.Item("ParentId").ToString())
                     Dim pResultParent As Parent = DataAccess.GetParentByParentId(nParentId)
@@ -52,10 +52,10 @@ Public Class FrmAppointment
                     item.SubItems.Add(String.Format("{0} {1}", pResultParent.FirstName, pResultParent.LastName))
                     ' Holds AppId, which the save loop reads back with CInt.
                     item.Tag = row.Item("AppId")
-                    LstPatient.Items.Add(item)
+                    LstAppointment.Items.Add(item)
                 Next
             Else
-                LstPatient.Items.Clear()
+                LstAppointment.Items.Clear()
             End If
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class FrmAppointment
     End Sub
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
-        For Each item As ListViewItem In LstPatient.Items
+        For Each item As ListViewItem In LstAppointment.Items
             If item.Checked Then
                 ' When chkApp is not chosen, chkApp2 is, and ticked appointments are deleted.
                 If chkApp.Checked Then
@@ -82,6 +82,6 @@ Public Class FrmAppointment
 
         MessageBox.Show("บันทึกข้อมูลเรียบร้อย", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' Clearing stops a second save from acting on the same entries until a new search.
-        LstPatient.Items.Clear()
+        LstAppointment.Items.Clear()
     End Sub
 End Class

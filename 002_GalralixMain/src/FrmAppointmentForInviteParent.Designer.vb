@@ -28,7 +28,7 @@ Partial Class FrmAppointmentForInviteParent
         Me.lstBadName = New System.Windows.Forms.ListView()
         Me.ColumnHeader4 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.txtPenalyName = New System.Windows.Forms.TextBox()
+        Me.txtPenaltyName = New System.Windows.Forms.TextBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.txtParents = New System.Windows.Forms.TextBox()
@@ -87,7 +87,7 @@ Partial Class FrmAppointmentForInviteParent
         '
         Me.GroupBox3.Controls.Add(Me.lstBadName)
         Me.GroupBox3.Controls.Add(Me.Label8)
-        Me.GroupBox3.Controls.Add(Me.txtPenalyName)
+        Me.GroupBox3.Controls.Add(Me.txtPenaltyName)
         Me.GroupBox3.Controls.Add(Me.Label7)
         Me.GroupBox3.Controls.Add(Me.Label6)
         Me.GroupBox3.Controls.Add(Me.txtParents)
@@ -126,14 +126,14 @@ Partial Class FrmAppointmentForInviteParent
         Me.Label8.TabIndex = 120
         Me.Label8.Text = "บทลงโทษ :"
         '
-        'txtPenalyName
+        'txtPenaltyName
         '
-        Me.txtPenalyName.Location = New System.Drawing.Point(83, 191)
-        Me.txtPenalyName.Multiline = True
-        Me.txtPenalyName.Name = "txtPenalyName"
-        Me.txtPenalyName.ReadOnly = True
-        Me.txtPenalyName.Size = New System.Drawing.Size(579, 69)
-        Me.txtPenalyName.TabIndex = 4
+        Me.txtPenaltyName.Location = New System.Drawing.Point(83, 191)
+        Me.txtPenaltyName.Multiline = True
+        Me.txtPenaltyName.Name = "txtPenaltyName"
+        Me.txtPenaltyName.ReadOnly = True
+        Me.txtPenaltyName.Size = New System.Drawing.Size(579, 69)
+        Me.txtPenaltyName.TabIndex = 4
         '
         'Label7
         '
@@ -391,7 +391,7 @@ Partial Class FrmAppointmentForInviteParent
     Friend WithEvents lstBadName As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents txtPenalyName As System.Windows.Forms.TextBox
+    Friend WithEvents txtPenaltyName As System.Windows.Forms.TextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents txtParents As System.Windows.Forms.TextBox

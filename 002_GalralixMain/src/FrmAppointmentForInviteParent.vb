@@ -43,7 +43,7 @@ Public Class FrmAppointmentForInviteParent
         lstBadName.Items.Clear()
         txtParents.Text = ""
         txtTeacher.Text = ""
-        txtPenalyName.Text = ""
+        txtPenaltyName.Text = ""
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs)
@@ -221,7 +221,7 @@ Public Class FrmAppointmentForInviteParent
             Next
 
             Dim pPenalty As Penalty = DataAccess.FindPenaltyByPoint(nCurrentPoint)
-            txtPenalyName.Text = pPenalty.PenaltyName
+            txtPenaltyName.Text = pPenalty.PenaltyName
         End If
 
     End Sub

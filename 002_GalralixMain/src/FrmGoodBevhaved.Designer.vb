@@ -27,7 +27,7 @@ Partial Class FrmGoodBevhaved
         Me.btnSave = New Telerik.WinControls.UI.RadButton()
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.btnDelete = New Telerik.WinControls.UI.RadButton()
-        Me.LstClass = New System.Windows.Forms.ListView()
+        Me.LstGoodBehavedCategory = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.txtPoint = New System.Windows.Forms.TextBox()
         Me.btnClear = New Telerik.WinControls.UI.RadButton()
@@ -82,19 +82,19 @@ Partial Class FrmGoodBevhaved
         Me.btnDelete.Text = "ลบ"
         Me.btnDelete.ThemeName = "ControlDefault"
         '
-        'LstClass
+        'LstGoodBehavedCategory
         '
-        Me.LstClass.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.LstGoodBehavedCategory.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.LstClass.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
-        Me.LstClass.FullRowSelect = True
-        Me.LstClass.GridLines = True
-        Me.LstClass.Location = New System.Drawing.Point(14, 56)
-        Me.LstClass.Name = "LstClass"
-        Me.LstClass.Size = New System.Drawing.Size(439, 152)
-        Me.LstClass.TabIndex = 27
-        Me.LstClass.UseCompatibleStateImageBehavior = False
-        Me.LstClass.View = System.Windows.Forms.View.Details
+        Me.LstGoodBehavedCategory.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
+        Me.LstGoodBehavedCategory.FullRowSelect = True
+        Me.LstGoodBehavedCategory.GridLines = True
+        Me.LstGoodBehavedCategory.Location = New System.Drawing.Point(14, 56)
+        Me.LstGoodBehavedCategory.Name = "LstGoodBehavedCategory"
+        Me.LstGoodBehavedCategory.Size = New System.Drawing.Size(439, 152)
+        Me.LstGoodBehavedCategory.TabIndex = 27
+        Me.LstGoodBehavedCategory.UseCompatibleStateImageBehavior = False
+        Me.LstGoodBehavedCategory.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader1
         '
@@ -194,7 +194,7 @@ Partial Class FrmGoodBevhaved
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(868, 225)
         Me.ControlBox = False
-        Me.Controls.Add(Me.LstClass)
+        Me.Controls.Add(Me.LstGoodBehavedCategory)
         Me.Controls.Add(Me.GroupUserDetail)
         Me.Name = "FrmGoodBevhaved"
         Me.Text = "ประพฤติดี"
@@ -212,7 +212,7 @@ Partial Class FrmGoodBevhaved
     Friend WithEvents btnSave As Telerik.WinControls.UI.RadButton
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnDelete As Telerik.WinControls.UI.RadButton
-    Friend WithEvents LstClass As System.Windows.Forms.ListView
+    Friend WithEvents LstGoodBehavedCategory As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents txtPoint As System.Windows.Forms.TextBox
     Friend WithEvents btnClear As Telerik.WinControls.UI.RadButton

@@ -46,7 +46,7 @@ Public Class FrmGoodBevhaved
         Dim pDs As DataSet = DataAccess.GetGoodBehavedCategoryDs
         Dim pLstItem As ListViewItem
 
-        LstClass.Items.Clear()
+        LstGoodBehavedCategory.Items.Clear()
 
         For Each pRow As DataRow In pDs.Tables(0).Rows
             ' The id is shown padded to six digits, so 42 appears as "000042".
@@ -55,7 +55,7 @@ Public Class FrmGoodBevhaved
             pLstItem.SubItems.Add(pRow("GoodBehavedCategoryPoint").ToString)
             ' The raw id is kept in Tag so selection never has to parse the padded display text.
             pLstItem.Tag = pRow("GoodBehavedCategoryId")
-            LstClass.Items.Add(pLstItem)
+            LstGoodBehavedCategory.Items.Add(pLstItem)
         Next
     End Sub
 
@@ -90,8 +90,8 @@ Public Class FrmGoodBevhaved
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' The selected row is removed locally; with no selection the list is reloaded
                     ' from the database.
-                    If LstClass.SelectedItems.Count > 0 Then
-                        LstClass.Items.Remove(LstClass.SelectedItems(0))
+                    If LstGoodBehavedCategory.SelectedItems.Count > 0 Then
+                        LstGoodBehavedCategory.Items.Remove(LstGoodBehavedCategory.SelectedItems(0))
                     Else
                         LoadData()
                     End If
@@ -133,7 +133,7 @@ Public Class FrmGoodBevhaved
             Exit Sub
         End If
 
-        If LstClass.SelectedItems.Count = 0 Then
+        If LstGoodBehavedCategory.SelectedItems.Count = 0 Then
             MessageBox.Show("เลือกรายการที่ต้องการแก้ไขก่อน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -189,11 +189,11 @@ Public Class FrmGoodBevhaved
     End Sub
 
 
-    Private Sub LstClass_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstClass.SelectedIndexChanged
+    Private Sub LstGoodBehavedCategory_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstGoodBehavedCategory.SelectedIndexChanged
         ' When the selection is cleared the count is zero, and the previous id and fields are left
         ' as they were.
-        If LstClass.SelectedItems.Count > 0 Then
-            m_nGoodBehavedCategoryId = CInt(LstClass.SelectedItems(0).Tag)
+        If LstGoodBehavedCategory.SelectedItems.Count > 0 Then
+            m_nGoodBehavedCategoryId = CInt(LstGoodBehavedCategory.SelectedItems(0).Tag)
             ShowDataOnControl(m_nGoodBehavedCategoryId)
         End If
     End Sub

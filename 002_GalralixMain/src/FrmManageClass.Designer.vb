@@ -24,7 +24,7 @@ Partial Class FrmManageClass
     Private Sub InitializeComponent()
         Me.txtClassCode = New System.Windows.Forms.TextBox()
         Me.GroupUserDetail = New System.Windows.Forms.GroupBox()
-        Me.rdbHightSchool = New System.Windows.Forms.RadioButton()
+        Me.rdbHighSchool = New System.Windows.Forms.RadioButton()
         Me.rdbJuniorSchool = New System.Windows.Forms.RadioButton()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.txtClassName = New System.Windows.Forms.TextBox()
@@ -56,7 +56,7 @@ Partial Class FrmManageClass
         'GroupUserDetail
         '
         Me.GroupUserDetail.Controls.Add(Me.btnClose)
-        Me.GroupUserDetail.Controls.Add(Me.rdbHightSchool)
+        Me.GroupUserDetail.Controls.Add(Me.rdbHighSchool)
         Me.GroupUserDetail.Controls.Add(Me.btnSave)
         Me.GroupUserDetail.Controls.Add(Me.btnDelete)
         Me.GroupUserDetail.Controls.Add(Me.rdbJuniorSchool)
@@ -73,15 +73,15 @@ Partial Class FrmManageClass
         Me.GroupUserDetail.TabStop = False
         Me.GroupUserDetail.Text = "ข้อมูลชั้นเรียน"
         '
-        'rdbHightSchool
+        'rdbHighSchool
         '
-        Me.rdbHightSchool.AutoSize = True
-        Me.rdbHightSchool.Location = New System.Drawing.Point(153, 70)
-        Me.rdbHightSchool.Name = "rdbHightSchool"
-        Me.rdbHightSchool.Size = New System.Drawing.Size(98, 17)
-        Me.rdbHightSchool.TabIndex = 7
-        Me.rdbHightSchool.Text = "มัธยมตอนปลาย"
-        Me.rdbHightSchool.UseVisualStyleBackColor = True
+        Me.rdbHighSchool.AutoSize = True
+        Me.rdbHighSchool.Location = New System.Drawing.Point(153, 70)
+        Me.rdbHighSchool.Name = "rdbHighSchool"
+        Me.rdbHighSchool.Size = New System.Drawing.Size(98, 17)
+        Me.rdbHighSchool.TabIndex = 7
+        Me.rdbHighSchool.Text = "มัธยมตอนปลาย"
+        Me.rdbHighSchool.UseVisualStyleBackColor = True
         '
         'rdbJuniorSchool
         '
@@ -229,7 +229,7 @@ Partial Class FrmManageClass
     Friend WithEvents btnDelete As Telerik.WinControls.UI.RadButton
     Friend WithEvents btnClear As Telerik.WinControls.UI.RadButton
     Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton
-    Friend WithEvents rdbHightSchool As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbHighSchool As System.Windows.Forms.RadioButton
     Friend WithEvents rdbJuniorSchool As System.Windows.Forms.RadioButton
     Friend WithEvents Label3 As System.Windows.Forms.Label
 

@@ -50,7 +50,7 @@ Public Class FrmManageClass
             If oClass.Grade = 1 Then
                 rdbJuniorSchool.Checked = True
             Else
-                rdbHightSchool.Checked = True
+                rdbHighSchool.Checked = True
             End If
 
         Else
