@@ -29,7 +29,6 @@ Public Class FrmAppointment
         ElseIf cbxGrade.Text = "" Then
             MessageBox.Show("กรุณาเลือกช่วงชั้น", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            Dim newReport As New rptReportStats()
             Dim fromDate As DateTime = dptFrom.Value.Date
             ' Stretches the end date to 23:59:59 of that day, so picking the 10th includes every
             ' appointment on the 10th.

@@ -52,8 +52,7 @@ Public Class FrmAppointmentForInviteParent
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         For Each item As ListViewItem In LstData.Items
-            Dim isCheck As Boolean = item.Checked
-            If isCheck Then
+            If item.Checked Then
                 ' Year and grade are read from the combos as they are now, not as they were at
                 ' search time.
                 Dim nYear As Integer = CInt(cbxYear.Text)
@@ -67,7 +66,6 @@ Public Class FrmAppointmentForInviteParent
                 ' back to 0 when the text is empty.
                 Dim nPoint As Integer = CInt(DataManager.ConvertToString(item.SubItems(2).Text, 0)) 'getpoint 
                 Dim pPenalty As Penalty = DataAccess.FindPenaltyByPoint(nPoint)
-                Dim sPenaltyId As String = pPenalty.PenaltyId
                 Dim sRemark As String = pPenalty.PenaltyName
                 Dim dtAppointmentDate As Date = dptFrom.Value
                 ' Hour and minute combos form a label such as "09 : 30"; an empty pick leaves that
@@ -80,9 +78,7 @@ Public Class FrmAppointmentForInviteParent
                 app.AppointmentDate = dtAppointmentDate
                 app.AppointmentTime = sTimeAppointmentLabel
                 app.AppStatus = 0
-                ' PenaltyId is a string here and must parse as an integer, or CInt throws and
-                ' later ticked rows are not saved.
-                app.AppType = CInt(sPenaltyId)
+                app.AppType = pPenalty.PenaltyId
                 app.Remark = sRemark
                 DataAccess.InsertAppointment(app)
             End If

@@ -61,7 +61,7 @@ Public Class FrmBadBehaved
             MessageBox.Show("กรุณาเลือกรายการก่อนทำการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
-                If DataAccess.DeleteMisconductCategoryByMisconductCategoryId(BLL.DataManager.ConvertToInteger(m_nCurrentMisconductCategoryId)) > 0 Then
+                If DataAccess.DeleteMisconductCategoryByMisconductCategoryId(m_nCurrentMisconductCategoryId) > 0 Then
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' Removes the selected row from the list directly; with no selection the list is
                     ' reloaded.

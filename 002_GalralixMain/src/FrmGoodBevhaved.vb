@@ -86,7 +86,7 @@ Public Class FrmGoodBevhaved
             MessageBox.Show("กรุณาเลือกรายการก่อนทำการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
-                If DataAccess.DeleteGoodBehavedCategoryByGoodBehavedCategoryId(DataManager.ConvertToInteger(m_nGoodBehavedCategoryId)) > 0 Then
+                If DataAccess.DeleteGoodBehavedCategoryByGoodBehavedCategoryId(m_nGoodBehavedCategoryId) > 0 Then
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' The selected row is removed locally; with no selection the list is reloaded
                     ' from the database.

@@ -75,7 +75,7 @@ Public Class FrmManageClass
             Exit Sub
         End If
         If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
-            If DataAccess.DeleteClassByClassId(BLL.DataManager.ConvertToInteger(m_nCurrentClassId)) > 0 Then
+            If DataAccess.DeleteClassByClassId(m_nCurrentClassId) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Dropping just the selected row avoids a database round trip; with no selection
                 ' the whole list is reloaded.

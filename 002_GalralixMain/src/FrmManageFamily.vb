@@ -348,7 +348,7 @@ Public Class FrmManageFamily
         If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.OK Then
             ' A count above 0 is taken as a successful delete. Zero or less shows the error
             ' message instead.
-            If DataAccess.DeleteParentByParentId(DataManager.ConvertToInteger(m_nCurrentParentId)) > 0 Then
+            If DataAccess.DeleteParentByParentId(m_nCurrentParentId) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The selected row is removed from the list directly instead of reloading the whole
                 ' list; with no selection the list is reloaded.

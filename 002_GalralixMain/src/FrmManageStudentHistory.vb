@@ -354,7 +354,7 @@ Public Class FrmManageStudentHistory
         Else
             If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 Try
-                    DataAccess.DeleteByStudentId(DataManager.ConvertToInteger(m_nCurrentStudentId))
+                    DataAccess.DeleteByStudentId(m_nCurrentStudentId)
                     DataAccess.DeleteScoreJuniorByStudentId(m_nCurrentStudentId)
                     DataAccess.DeleteScoreSeniorByStudentId(m_nCurrentStudentId)
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -614,9 +614,8 @@ Public Class FrmManageStudentHistory
     End Sub
 
     Private Sub txtSearchStudent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearchStudent.KeyPress
-        ' Character 13 is Enter, so pressing Enter in the search box runs the same search as the
-        ' button.
-        If e.KeyChar = Convert.ToChar(13) Then
+        ' Pressing Enter in the search box runs the same search as the button.
+        If e.KeyChar = ControlChars.Cr Then
             SearchData()
         End If
     End Sub

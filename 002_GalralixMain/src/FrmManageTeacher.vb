@@ -137,7 +137,7 @@ Public Class FrmManageTeacher
         If m_nCurrentTeacherId = 0 Then
             MessageBox.Show("กรุณาเลือกรายการก่อนทำการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         ElseIf MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
-            If DataAccess.DeleteTeacherByTeacherId(DataManager.ConvertToInteger(m_nCurrentTeacherId)) > 0 Then
+            If DataAccess.DeleteTeacherByTeacherId(m_nCurrentTeacherId) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The selected list row is removed; with no selection the list is reloaded from
                 ' the database.

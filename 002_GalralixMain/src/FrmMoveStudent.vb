@@ -153,7 +153,7 @@ Public Class FrmMoveStudent
         If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.OK Then
 
             Try
-                DataAccess.DeleteByStudentId(DataManager.ConvertToInteger(m_nCurrentStudentId))
+                DataAccess.DeleteByStudentId(m_nCurrentStudentId)
                 DataAccess.DeleteScoreJuniorByStudentId(m_nCurrentStudentId)
                 DataAccess.DeleteScoreSeniorByStudentId(m_nCurrentStudentId)
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)

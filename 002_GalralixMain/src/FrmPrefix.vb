@@ -64,7 +64,7 @@ Public Class FrmPrefix
         End If
         If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", _
                             MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
-            If DataAccess.DeletePrefixByPrefixId(DataManager.ConvertToInteger(m_nCurrentPrefixId)) > 0 Then
+            If DataAccess.DeletePrefixByPrefixId(m_nCurrentPrefixId) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The selected row is the one the current id came from, so it is removed locally

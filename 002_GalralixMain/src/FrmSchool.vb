@@ -128,7 +128,7 @@ Public Class FrmSchool
                 ' Only a positive count is treated as a delete. The selected row is then removed
                 ' from the list rather than reloading the whole list; with no selection the list
                 ' is reloaded.
-                If DataAccess.DeleteSchoolBySchoolId(DataManager.ConvertToInteger(m_nCurrentSchoolId)) > 0 Then
+                If DataAccess.DeleteSchoolBySchoolId(m_nCurrentSchoolId) > 0 Then
 
                     MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     If lstSchool.SelectedItems.Count > 0 Then

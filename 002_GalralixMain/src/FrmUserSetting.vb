@@ -159,7 +159,7 @@ Public Class FrmUserSetting
         End If
 
         If MessageBox.Show("กรุณายืนยันการลบข้อมูล", "แจ้งเตือน", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
-            If DataAccess.DeleteByUserId(DataManager.ConvertToInteger(m_nCurrentUserId)) > 0 Then
+            If DataAccess.DeleteByUserId(m_nCurrentUserId) > 0 Then
                 MessageBox.Show("เสร็จสิ้นการลบข้อมูล", "แจ้งให้ทราบ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If LstUser.SelectedItems.Count > 0 Then
                     LstUser.Items.Remove(LstUser.SelectedItems(0))
